@@ -1,0 +1,3 @@
+Public Class frmAPIOutput
+
+End Class

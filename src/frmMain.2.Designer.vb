@@ -1,0 +1,54 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TestplanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents labParcoursProgress As System.Windows.Forms.Label
+    Friend WithEvents ProgressBarParcours As System.Windows.Forms.ProgressBar
+    Friend WithEvents chkSelectPrinter As System.Windows.Forms.CheckBox
+    Friend WithEvents butPrint As System.Windows.Forms.Button
+    Friend WithEvents butAdd As System.Windows.Forms.Button
+    Friend WithEvents WedstrijdStatistiekenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents txtComment As System.Windows.Forms.TextBox
+    Friend WithEvents labComment As System.Windows.Forms.Label
+    Friend WithEvents PrintUitslagenBladToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents APIWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents APIStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents APITimer As System.Windows.Forms.Timer
+    Friend WithEvents CheckVoorUpdateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents APIToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintDocumentResults As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewDialogResults As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents SorteerOpKampioenschapToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents butSortOnChampionship As System.Windows.Forms.Button
+    Friend WithEvents PrintNKUitslagenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintNKUitslagenBladToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents butPrintChampionship As System.Windows.Forms.Button
+    Friend WithEvents NKUitslagenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents butSizeUp As System.Windows.Forms.Button
+    Friend WithEvents butSizeDown As System.Windows.Forms.Button
+    Friend WithEvents labTextSize As System.Windows.Forms.Label
+    Friend WithEvents GameTypeLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents butPrintChampionshipStartlist As System.Windows.Forms.Button
+    Friend WithEvents AlleUitslagenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkML As System.Windows.Forms.CheckBox
+    Friend WithEvents APIDownloadScoresToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListInstallerFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DownloadLicentieEnDataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UploadUitslagenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents labGameListStatus As System.Windows.Forms.Label
+    Friend WithEvents labStrikethrough As System.Windows.Forms.Label
+    Friend WithEvents labPrintSize As System.Windows.Forms.Label
+    Friend WithEvents BackupToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WarningLabel As ToolStripStatusLabel
+    Friend WithEvents DataGridViewTextBoxColumn15 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn18 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn19 As DataGridViewTextBoxColumn
+End Class
