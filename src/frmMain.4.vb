@@ -49,7 +49,7 @@ Partial Public Class frmMain
                 ' The game logo replaces the application icon only when the file exists and a
                 ' competition or championship game is set.
                 If frmSettings.chkCompetitionGame.Checked = True Or frmSettings.chkChampionshipGame.Checked = True Then
-                    LogoImage = Image.FromFile(Application.StartupPath & "\data\gamelogo.png")
+                    LogoImage = Image.FromFile(IO.Path.Combine(Application.StartupPath, "data", "gamelogo.png"))
                 End If
             End If
             p3 = New Point(e.MarginBounds.Right - LogoImage.Width, e.MarginBounds.Top - 50)
@@ -351,7 +351,7 @@ Partial Public Class frmMain
 
 
     End Sub
-    Private Sub PrintParcoursUitslagToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintParcoursUitslagToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintParcoursUitslagToolStripMenuItem.Click, butPrint.Click
         PrintType = 2
         PrintCombinedGroup = False
         PrintParcoursUitslag()
@@ -435,7 +435,7 @@ Partial Public Class frmMain
         GameGrid.Columns(22).Visible = cShow
     End Sub
 
-    Private Sub PrintStartLijstToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintStartLijstToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintStartLijstToolStripMenuItem.Click
         ' Clears GameGrid before the start list is loaded into it.
         ClearFields()
         If dataGridMain.RowCount > 0 Then

@@ -11,8 +11,6 @@ Imports System.IO.Compression
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Public Const cAPIHashPSK As String = "YOUR_API_HASH_PSK"
-
     Private Sub FillCombos()
         If frmSettings.gridGameSettings.RowCount > 0 Then
             comboGame.Items.Clear()

@@ -25,15 +25,15 @@ Partial Public Class frmMain
     ''' <summary>
     ''' All three count controls recalculate the points straight away through CalcPoints(False).
     ''' </summary>
-    Private Sub nudParcoursFault_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub nudParcoursFault_ValueChanged(sender As Object, e As EventArgs) Handles nudParcoursFault.ValueChanged
         CalcPoints(False)
     End Sub
 
-    Private Sub nudFault_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub nudFault_ValueChanged(sender As Object, e As EventArgs) Handles nudFault.ValueChanged
         CalcPoints(False)
     End Sub
 
-    Private Sub nudRefused_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub nudRefused_ValueChanged(sender As Object, e As EventArgs) Handles nudRefused.ValueChanged
         CalcPoints(False)
     End Sub
 
@@ -42,7 +42,7 @@ Partial Public Class frmMain
     ''' n is copied back to the n-th visible column, so the visible columns must keep their order
     ''' while the dialog is open.
     ''' </summary>
-    Private Sub dataGridPlayers_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub dataGridPlayers_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dataGridPlayers.CellDoubleClick
         'Show all fields double clicked
         Dim MyHeaderCell As DataGridViewHeaderCell = frmEdit.GridPlayer.TopLeftHeaderCell
         For iCnt As Integer = 0 To dataGridPlayers.ColumnCount - 1
@@ -139,7 +139,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Points are hidden only when AutoHidePoints is set in the configuration.
     ''' </summary>
-    Private Sub TimerAutoHide_Tick(sender As Object, e As EventArgs)
+    Private Sub TimerAutoHide_Tick(sender As Object, e As EventArgs) Handles TimerAutoHide.Tick
         If ConfigData.AutoHidePoints Then
             HideGameGridPoints(False)
         End If
@@ -163,7 +163,7 @@ Partial Public Class frmMain
     ''' built. AppStatus values of 10 and above are left as they are; lower values become 2 during
     ''' printing and 0 afterwards.
     ''' </summary>
-    Private Sub PrintAlleUitslagenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintAlleUitslagenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintAlleUitslagenToolStripMenuItem.Click
         TimerAutoHide.Enabled = False
         UpdateGameGrid()
         If AppStatus < 10 Then AppStatus = 2
@@ -220,7 +220,7 @@ Partial Public Class frmMain
     ''' spreads over several calls: mRow holds the next grid row to print, and MultiPagesCount moves
     ''' on only once the course is finished.
     ''' </summary>
-    Private Sub PrintDocument2_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs, Optional iResults As Boolean = False)
+    Private Sub PrintDocument2_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument2.PrintPage
         Dim sf As New StringFormat(StringFormatFlags.LineLimit)
         sf.LineAlignment = StringAlignment.Center
         sf.Trimming = StringTrimming.EllipsisCharacter
@@ -317,9 +317,9 @@ Partial Public Class frmMain
             ' Both logos are read from the data folder under the program folder: gamelogo.png for
             ' competitions, applogo.png otherwise. A missing file raises an exception and stops
             ' the page.
-            Dim logoimgSynelor As Image = Image.FromFile(Application.StartupPath & "\data\gamelogo.png")
+            Dim logoimgSynelor As Image = Image.FromFile(IO.Path.Combine(Application.StartupPath, "data", "gamelogo.png"))
             If frmSettings.chkCompetitionGame.Checked = False Then
-                logoimgSynelor = Image.FromFile(Application.StartupPath & "\data\applogo.png")
+                logoimgSynelor = Image.FromFile(IO.Path.Combine(Application.StartupPath, "data", "applogo.png"))
             End If
 
             Dim ptlogo As New Point(e.MarginBounds.Right - logoimgSynelor.Width, e.MarginBounds.Top - 50)
@@ -524,7 +524,7 @@ Partial Public Class frmMain
     ''' Resets the page state at the start of every run. The preview renders all pages, and printing
     ''' from the preview runs through them again from the first course.
     ''' </summary>
-    Private Sub PrintDocument2_BeginPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs)
+    Private Sub PrintDocument2_BeginPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument2.BeginPrint
         MultiPagesCount = 0
         mRow = 0
         newpage = True
@@ -532,7 +532,7 @@ Partial Public Class frmMain
         PrintPreviewDialog1.PrintPreviewControl.Zoom = 1
     End Sub
 
-    Private Sub WedstrijdDataToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub WedstrijdDataToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WedstrijdDataToolStripMenuItem.Click
         TimerAutoHide.Enabled = False
 
         If frmImport.ShowDialog() = DialogResult.OK Then
@@ -550,7 +550,7 @@ Partial Public Class frmMain
         TimerAutoHide.Enabled = True
     End Sub
 
-    Private Sub DatabaseToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+    Private Sub DatabaseToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles DatabaseToolStripMenuItem1.Click
         If OpenImportFile.ShowDialog() = DialogResult.OK Then
             ' The start-list type is set before the view is reset, so the loaded file appears in
             ' start-list form.

@@ -1,0 +1,50 @@
+Imports System.Security.Cryptography
+
+Public Class StartTests
+
+    <Fact>
+    Public Sub SettingsDefaultsAreWrittenAndReadBack()
+        StartMain()
+        Dim cfg As ConfigType = ConfigType.ReadConfig()
+        Assert.Equal(100, cfg.PrintZoom)
+        Assert.False(IO.File.Exists(ConfigType.ConfigFileName().Replace("\", "/")))
+        cfg.PrintZoom = 80
+        cfg.ShowRefused = False
+        cfg.APIUrl = "http://127.0.0.1:9999/"
+        cfg.WriteConfig()
+        Dim back As ConfigType = ConfigType.ReadConfig()
+        Assert.Equal(80, back.PrintZoom)
+        Assert.False(back.ShowRefused)
+        Assert.Equal("http://127.0.0.1:9999/", back.APIUrl)
+        Assert.StartsWith("ConfigVersion=" & frmMain.cConfigVersion, IO.File.ReadAllText(ConfigType.ConfigFileName()))
+    End Sub
+
+    <Fact>
+    Public Sub Simple3DesRoundTripAndWrongKey()
+        Dim sCipher As String = New Simple3Des("sleutel").EncryptData("Organisator" & vbTab & "Wedstrijd")
+        Assert.Equal("Organisator" & vbTab & "Wedstrijd", New Simple3Des("sleutel").DecryptData(sCipher))
+        Assert.ThrowsAny(Of CryptographicException)(Function() New Simple3Des("andere sleutel").DecryptData(sCipher))
+    End Sub
+
+    <Fact>
+    Public Sub LicenceIsRefusedWithoutFileAndWithWrongPassphrase()
+        Dim main As frmMain = StartMain()
+        Using closer As New DialogCloser(Function(f) DialogResult.OK)
+            Assert.False(main.LicenseDecoding())
+            Assert.Contains("Licentie error", String.Join("|", closer.Texts))
+            Assert.Contains("License; No license file found", LogText())
+        End Using
+        Assert.False(main.tabMain.Enabled)
+        Assert.Equal("Niet geregistreerd", main.GameTypeLabel.Text)
+        Assert.Contains("JalmeRix Secretariaat", main.Text)
+
+        main.ConfigData.LicenseHash = New Simple3Des("juiste code").EncryptData("Org" & vbTab & "Game" & vbTab & "Loc" & vbTab & "1" & vbTab & "2026" & vbTab & "20200101,20991231")
+        main.ConfigData.appLicensePSK = New Simple3Des(Environment.MachineName).EncryptData("verkeerde code")
+        Using closer As New DialogCloser(Function(f) DialogResult.OK)
+            Assert.False(main.LicenseDecoding())
+            Assert.Contains("Licentie error", String.Join("|", closer.Texts))
+            Assert.Contains("License; License could not be read or wrong password", LogText())
+        End Using
+        Assert.False(main.ImportToolStripMenuItem.Enabled)
+    End Sub
+End Class

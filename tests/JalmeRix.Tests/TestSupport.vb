@@ -1,0 +1,80 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's forms as it runs them: its default form instances, its settings under a
+''' settings folder of the test's own, and a closer for the modal dialogs a job opens.
+''' </summary>
+Public Module TestSupport
+    Public ReadOnly ConfigHome As String = IO.Path.Combine(IO.Path.GetTempPath(), "jalmerix-tests-" & Process.GetCurrentProcess().Id)
+
+    ''' <summary>
+    ''' The main form with fresh settings and an empty game, behind the licence: what a valid
+    ''' licence unlocks is enabled as LicenseDecoding enables it.
+    ''' </summary>
+    Public Function StartMain() As frmMain
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", ConfigHome)
+        If IO.Directory.Exists(ConfigHome) Then IO.Directory.Delete(ConfigHome, True)
+        Dim main As frmMain = My.MyProject.Forms.frmMain
+        main.ConfigData = ConfigType.ReadConfig()
+        main.ConfigData.displaylevel = -1
+        main.ConfigData.loglevel = 7
+        main.AppStatus = 0
+        main.tabMain.Enabled = True
+        main.dataGridPlayers.Rows.Clear()
+        main.dataGridMain.Rows.Clear()
+        My.MyProject.Forms.frmSettings.gridGameSettings.Rows.Clear()
+        main.ClearFields()
+        Return main
+    End Function
+
+    Public Function LogText() As String
+        Dim sDir As String = IO.Path.Combine(ConfigHome, "JalmeRix", "log")
+        If Not IO.Directory.Exists(sDir) Then Return ""
+        Return String.Join("", IO.Directory.GetFiles(sDir).Select(Function(f) IO.File.ReadAllText(f)))
+    End Function
+
+    ''' <summary>
+    ''' Writes a start list file with the header of template version iVersion.
+    ''' </summary>
+    Public Function StartListFile(iVersion As Integer, ParamArray lines() As String) As String
+        Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "startlijst" & iVersion & "-" & Guid.NewGuid().ToString("N") & ".csv")
+        Dim sHeader As String = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, If(iVersion = 2, "Startlijst-Import-Template2.csv", "Startlijst-Import-Template.csv")))(0)
+        IO.File.WriteAllLines(sFile, {sHeader}.Concat(lines))
+        Return sFile
+    End Function
+End Module
+
+''' <summary>
+''' Answers every modal dialog that opens while it runs: Answer gets the dialog and may fill it
+''' in; the dialog is then closed with the result Answer returns. Texts keeps what each showed.
+''' </summary>
+Public Class DialogCloser
+    Implements IDisposable
+    Private WithEvents Timer1 As New Timer With {.Interval = 100}
+    Public ReadOnly Texts As New List(Of String)
+    Public Answer As Func(Of Form, DialogResult) = Function(f) DialogResult.Cancel
+
+    Public Sub New(Optional answer As Func(Of Form, DialogResult) = Nothing)
+        If answer IsNot Nothing Then Me.Answer = answer
+        Timer1.Start()
+    End Sub
+
+    Private Shared Function AllText(c As Control) As String
+        Return c.Text & " " & String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) AllText(x)))
+    End Function
+
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Modal AndAlso f.Visible Then
+                Texts.Add(AllText(f))
+                f.DialogResult = Answer(f)
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Timer1.Stop()
+        Timer1.Dispose()
+    End Sub
+End Class
