@@ -184,14 +184,16 @@ Partial Public Class frmMain
     ''' belong to one parcours: highest points first, then the fastest time. Withdrawn rows and
     ''' runs not yet entered get no rank.
     ''' </summary>
-    Private Sub RankRows(grid As DataGridView, rows As List(Of Integer), sSPT As String, sMPT As String)
+    Private Sub RankRows(grid As DataGridView, rows As List(Of Integer), sSPT As String, sMPT As String, Optional iKeepPoints As Boolean = False)
         Dim ranked As New List(Of Integer)
         For Each r As Integer In rows
             Dim iTimeFault As Integer
-            grid(ggColumnPoints, r).Value = CalcRunPoints(grid(ggColumnTime, r).Value & "", sSPT, sMPT, Val(grid(ggColumnPF, r).Value & ""),
-                Val(grid(ggColumnF, r).Value & ""), Val(grid(ggColumnW, r).Value & ""), grid(ggColumnVak, r).Value = "1",
-                grid(ggColumnDisk, r).Value = "1", grid(ggColumnML, r).Value = "1", iTimeFault)
-            grid(ggColumnTimeFault, r).Value = CStr(iTimeFault)
+            If Not iKeepPoints Then
+                grid(ggColumnPoints, r).Value = CalcRunPoints(grid(ggColumnTime, r).Value & "", sSPT, sMPT, Val(grid(ggColumnPF, r).Value & ""),
+                    Val(grid(ggColumnF, r).Value & ""), Val(grid(ggColumnW, r).Value & ""), grid(ggColumnVak, r).Value = "1",
+                    grid(ggColumnDisk, r).Value = "1", grid(ggColumnML, r).Value = "1", iTimeFault)
+                grid(ggColumnTimeFault, r).Value = CStr(iTimeFault)
+            End If
             grid(ggColumnRanking, r).Value = ""
             If grid(ggColumnCancelled, r).Value <> "1" And grid(ggColumnPoints, r).Value <> "" Then ranked.Add(r)
         Next
@@ -215,16 +217,17 @@ Partial Public Class frmMain
     End Function
 
     ''' <summary>
-    ''' Points and ranking of the parcours in GameGrid, copied to dataGridMain (the ranking not
-    ''' for a combined group, whose rows belong to several parcours).
+    ''' Points and ranking of the parcours in GameGrid, copied to dataGridMain. A combined group
+    ''' holds rows of several parcours: it is ranked on the points each row already has.
     ''' </summary>
     Public Sub RecalcCurrentGame()
         If GameGrid.RowCount = 0 Then Exit Sub
-        RankRows(GameGrid, Enumerable.Range(0, GameGrid.RowCount).ToList, txtSPT.Text, txtMPT.Text)
+        RankRows(GameGrid, Enumerable.Range(0, GameGrid.RowCount).ToList, txtSPT.Text, txtMPT.Text, PrintCombinedGroup)
+        If PrintCombinedGroup Then Exit Sub
         For r As Integer = 0 To GameGrid.RowCount - 1
             Dim iMain As Integer = FindMainRow(r)
             If iMain >= 0 Then
-                If Not PrintCombinedGroup Then dataGridMain(ggColumnRanking, iMain).Value = GameGrid(ggColumnRanking, r).Value
+                dataGridMain(ggColumnRanking, iMain).Value = GameGrid(ggColumnRanking, r).Value
                 dataGridMain(ggColumnTimeFault, iMain).Value = GameGrid(ggColumnTimeFault, r).Value
                 dataGridMain(ggColumnPoints, iMain).Value = GameGrid(ggColumnPoints, r).Value
             End If

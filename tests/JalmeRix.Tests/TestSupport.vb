@@ -67,8 +67,13 @@ Public Class DialogCloser
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.Modal AndAlso f.Visible Then
                 Texts.Add(AllText(f))
-                f.DialogResult = Answer(f)
-                f.Close()
+                Dim result As DialogResult = Answer(f)
+                If result = DialogResult.OK AndAlso TypeOf f.AcceptButton Is Button Then
+                    CType(f.AcceptButton, Button).PerformClick()
+                Else
+                    f.DialogResult = result
+                    f.Close()
+                End If
             End If
         Next
     End Sub
@@ -78,3 +83,41 @@ Public Class DialogCloser
         Timer1.Dispose()
     End Sub
 End Class
+
+Public Module UiSupport
+    ''' <summary>
+    ''' Clicks a button or menu item as the user does: its Click event runs the handlers joined
+    ''' to it.
+    ''' </summary>
+    Public Sub ClickOn(item As Object)
+        item.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(item, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Runs a print document's pages through a preview controller and returns them.
+    ''' </summary>
+    Public Function PreviewPages(doc As Printing.PrintDocument) As Printing.PreviewPageInfo()
+        Dim controller As New Printing.PreviewPrintController
+        doc.PrintController = controller
+        doc.Print()
+        Return controller.GetPreviewPageInfo()
+    End Function
+
+    ''' <summary>
+    ''' Imports a start list of entrants in two classes through the Wedstrijd data menu.
+    ''' </summary>
+    Public Function ImportSample(main As frmMain) As Boolean
+        Dim sFile As String = StartListFile(2,
+            "1;L1;Anna;Bo;Border collie;Teef;A;V;;2015;;;NK",
+            "2;L2;Bert;Rex;Labrador;Reu;A;V;;2016;;;",
+            "3;L3;Carla;Max;Poedel;Reu;A;V;;2017;;;NK",
+            "4;L4;Dirk;Fleur;Beagle;Teef;A;G;s;2019;;;",
+            "5;L5;Eva;Sam;Kelpie;Reu;A;G;c;2020;;;")
+        main.ConfigData.ImportVersionCSV = 2
+        main.OpenImportFile.FileName = sFile
+        Using closer As New DialogCloser(Function(f) DialogResult.OK)
+            ClickOn(main.WedstrijdDataToolStripMenuItem)
+        End Using
+        Return main.dataGridPlayers.RowCount = 5
+    End Function
+End Module
