@@ -271,7 +271,6 @@ Partial Public Class frmMain
     Private Sub AlleUitslagenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AlleUitslagenToolStripMenuItem.Click, NKUitslagenToolStripMenuItem.Click
         ExportFile.FilterIndex = 1
         ExportFile.DefaultExt = "csv"
-        ExportFile.FileName = If(sender Is NKUitslagenToolStripMenuItem, "NK-uitslagen.csv", "Uitslagen.csv")
         If ExportFile.ShowDialog() = DialogResult.OK Then ExportResults(ExportFile.FileName, sender Is NKUitslagenToolStripMenuItem)
     End Sub
 
@@ -283,7 +282,6 @@ Partial Public Class frmMain
         If iSilent Then
             WriteInventoryDBFile(False, "")
         Else
-            ExportFile.FileName = "JalmeRix-database.txt"
             If ExportFile.ShowDialog() = DialogResult.OK Then WriteInventoryDBFile(False, ExportFile.FileName)
         End If
     End Sub

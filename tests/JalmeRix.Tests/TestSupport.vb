@@ -63,19 +63,28 @@ Public Class DialogCloser
         Return c.Text & " " & String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) AllText(x)))
     End Function
 
+    Private ReadOnly Answered As New HashSet(Of Form)
+
+    ''' <summary>
+    ''' Each dialog is answered after the tick returns, so a dialog that it opens in turn is
+    ''' answered too.
+    ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.Modal AndAlso f.Visible Then
-                Texts.Add(AllText(f))
-                Dim result As DialogResult = Answer(f)
-                If result = DialogResult.OK AndAlso TypeOf f.AcceptButton Is Button Then
-                    CType(f.AcceptButton, Button).PerformClick()
-                Else
-                    f.DialogResult = result
-                    f.Close()
-                End If
-            End If
+            If f.Modal AndAlso f.Visible AndAlso Answered.Add(f) Then f.BeginInvoke(Sub() AnswerDialog(f))
         Next
+    End Sub
+
+    Private Sub AnswerDialog(f As Form)
+        Texts.Add(AllText(f))
+        Dim result As DialogResult = Answer(f)
+        Answered.Remove(f)
+        If result = DialogResult.OK AndAlso TypeOf f.AcceptButton Is Button Then
+            CType(f.AcceptButton, Button).PerformClick()
+        Else
+            f.DialogResult = result
+            f.Close()
+        End If
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
