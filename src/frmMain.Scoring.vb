@@ -53,13 +53,15 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' The points of the run in the inputs, shown in txtPoints; iStore also writes them and the
-    ''' time fault to the current GameGrid row.
+    ''' time fault to the current GameGrid row. Returns "" while the run is not entered.
     ''' </summary>
     Public Function CalcPoints(iStore As Boolean) As String
         Dim iTimeFault As Integer
         Dim sPoints As String = CalcRunPoints(txtTime.Text, txtSPT.Text, txtMPT.Text, nudParcoursFault.Value, nudFault.Value, nudRefused.Value,
                                               chkVak.Checked, chkDisc.Checked, chkML.Checked, iTimeFault)
-        txtPoints.Text = sPoints
+        ' Before the time is entered, the points that the faults so far leave are shown.
+        txtPoints.Text = If(sPoints = "", CalcRunPoints("0", txtSPT.Text, txtMPT.Text, nudParcoursFault.Value, nudFault.Value, nudRefused.Value,
+                                                         chkVak.Checked, chkDisc.Checked, chkML.Checked, 0), sPoints)
         If iStore And PlayerIndex >= 0 And PlayerIndex < GameGrid.RowCount Then
             GameGrid(ggColumnTimeFault, PlayerIndex).Value = CStr(iTimeFault)
             GameGrid(ggColumnPoints, PlayerIndex).Value = sPoints
