@@ -102,10 +102,9 @@ Partial Public Class frmMain
             End If
         Next
         PlayerIndex = 0
-        SortOnStartnumber(False)
         GameValueCheck(True, False)
         EnableInputObjects(GameGrid.RowCount > 0)
-        FillPlayerCombo()
+        SortOnStartnumber(False)
         RecalcCurrentGame()
         ShowParcoursProgress()
     End Sub
@@ -223,7 +222,8 @@ Partial Public Class frmMain
     ''' holds rows of several parcours: it is ranked on the points each row already has.
     ''' </summary>
     Public Sub RecalcCurrentGame()
-        If GameGrid.RowCount = 0 Then Exit Sub
+        ' A championship or day standing (PrintType 4 to 6) that is being printed stays as it is.
+        If GameGrid.RowCount = 0 Or (PrintType >= ptResultsChampionship And Not PrintCombinedGroup) Then Exit Sub
         RankRows(GameGrid, Enumerable.Range(0, GameGrid.RowCount).ToList, txtSPT.Text, txtMPT.Text, PrintCombinedGroup)
         If PrintCombinedGroup Then Exit Sub
         For r As Integer = 0 To GameGrid.RowCount - 1
@@ -314,12 +314,19 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Sorts GameGrid on a number column, rows without a number last.
+    ''' Sorts GameGrid on a number column, rows without a number last. The entrant list follows the
+    ''' new order, with the entrant that was current selected where iKeepEntrant, else the first.
     ''' </summary>
-    Private Sub SortGameGrid(iColumn As Integer, iFillCombo As Boolean)
+    Private Sub SortGameGrid(iColumn As Integer, iKeepEntrant As Boolean)
         If GameGrid.RowCount = 0 Then Exit Sub
         GameGrid.Sort(New NumberColumnComparer(iColumn))
-        If iFillCombo Then FillPlayerCombo()
+        FollowSortedGrid(iKeepEntrant)
+    End Sub
+
+    Private Sub FollowSortedGrid(iKeepEntrant As Boolean)
+        Dim sCurrent As String = comboPlayer.Text
+        FillPlayerCombo()
+        If iKeepEntrant And comboPlayer.Items.Contains(sCurrent) Then comboPlayer.SelectedItem = sCurrent
     End Sub
 
     Private Class NumberColumnComparer
@@ -338,23 +345,23 @@ Partial Public Class frmMain
     End Class
 
     ''' <summary>
-    ''' iFillCombo rebuilds the entrant list so it follows the new order.
+    ''' iKeepEntrant keeps the current entrant selected in the entrant list, which follows the sort.
     ''' </summary>
-    Public Sub SortOnRanking(iFillCombo As Boolean)
-        SortGameGrid(ggColumnRanking, iFillCombo)
+    Public Sub SortOnRanking(iKeepEntrant As Boolean)
+        SortGameGrid(ggColumnRanking, iKeepEntrant)
     End Sub
 
-    Public Sub SortOnStartnumber(iFillCombo As Boolean)
-        SortGameGrid(ggColumnStartNumber, iFillCombo)
+    Public Sub SortOnStartnumber(iKeepEntrant As Boolean)
+        SortGameGrid(ggColumnStartNumber, iKeepEntrant)
     End Sub
 
     ''' <summary>
     ''' The championship standing: the points of each entrant in GameGrid summed over all its
     ''' parcours in dataGridMain, ranked in column 0. iRecalc recalculates all parcours first,
     ''' iOnlyNK ranks only the rows marked NK in column 24, iShowTotal puts the total in the
-    ''' points column, and iFillCombo rebuilds the entrant list.
+    ''' points column, and iKeepEntrant keeps the current entrant selected.
     ''' </summary>
-    Public Sub SortOnChampionship(iFillCombo As Boolean, iOnlyNK As Boolean, iShowTotal As Boolean, iRecalc As Boolean)
+    Public Sub SortOnChampionship(iKeepEntrant As Boolean, iOnlyNK As Boolean, iShowTotal As Boolean, iRecalc As Boolean)
         If GameGrid.RowCount = 0 Then Exit Sub
         If iRecalc Then RecalcAllGame(False)
         Dim totals As New Dictionary(Of Integer, Integer)
@@ -374,7 +381,7 @@ Partial Public Class frmMain
             GameGrid(ggColumnRanking, ranked(i)).Value = If(i > 0 AndAlso totals(ranked(i)) = totals(ranked(i - 1)), GameGrid(ggColumnRanking, ranked(i - 1)).Value, CStr(i + 1))
         Next
         GameGrid.Sort(New NumberColumnComparer(ggColumnRanking))
-        If iFillCombo Then FillPlayerCombo()
+        FollowSortedGrid(iKeepEntrant)
     End Sub
 
     Private Sub SorteerOpRankingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SorteerOpRankingToolStripMenuItem.Click

@@ -1,15 +1,124 @@
 Public Class PrintTests
-    <Fact>
-    Public Sub StartListPrintsItsPages()
+
+    ''' <summary>
+    ''' Runs a print job; each preview it opens is printed through a preview controller, and what
+    ''' the job has set up at that moment is kept by Inspect.
+    ''' </summary>
+    Private Shared Function PreviewsOf(job As Action, Optional inspect As Action(Of PrintPreviewDialog) = Nothing) As List(Of Integer)
+        Dim pages As New List(Of Integer)
+        Using closer As New DialogCloser(Function(f)
+                                             If TypeOf f Is PrintPreviewDialog Then
+                                                 Dim preview As PrintPreviewDialog = CType(f, PrintPreviewDialog)
+                                                 pages.Add(PreviewPages(preview.Document).Length)
+                                                 If inspect IsNot Nothing Then inspect(preview)
+                                             End If
+                                             Return DialogResult.Cancel
+                                         End Function)
+            job()
+        End Using
+        Return pages
+    End Function
+
+    Private Shared Function Order(main As frmMain) As String()
+        Return main.GameGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray
+    End Function
+
+    ''' <summary>
+    ''' The sample with the first parcours (class V) shown and partly scored: Anna 45, Bert 48.
+    ''' </summary>
+    Private Shared Function ScoredSample() As frmMain
         Dim main As frmMain = StartMain()
         Assert.True(ImportSample(main))
-        Dim pages As Integer = 0
-        Using closer As New DialogCloser(Function(f)
-                                             If TypeOf f Is PrintPreviewDialog Then pages = PreviewPages(main.PrintDocument1).Count
-                                             Return DialogResult.OK
-                                         End Function)
-            ClickOn(main.PrintStartLijstToolStripMenuItem)
-        End Using
-        Assert.Equal(1, pages)
+        For iRow As Integer = 0 To My.MyProject.Forms.frmSettings.gridGameSettings.RowCount - 1
+            My.MyProject.Forms.frmSettings.gridGameSettings(2, iRow).Value = "30"
+            My.MyProject.Forms.frmSettings.gridGameSettings(3, iRow).Value = "60"
+        Next
+        main.comboGame.SelectedIndex = 0
+        main.txtTime.Text = "25" : main.nudParcoursFault.Value = 1
+        ClickOn(main.butNext)
+        main.txtTime.Text = "32"
+        ClickOn(main.butNext)
+        Return main
+    End Function
+
+    <Fact>
+    Public Sub StartListPrintsEveryEntrantOfTheLevel()
+        Dim main As frmMain = StartMain()
+        Assert.True(ImportSample(main))
+        main.dataGridMain(frmMain.ggColumnCancelled, 3).Value = "1"
+        Dim rows As Integer = 0
+        Dim shown As String = ""
+        Assert.Equal({1}, PreviewsOf(Sub() ClickOn(main.PrintStartLijstToolStripMenuItem),
+                                     Sub(p)
+                                         rows = main.GameGrid.RowCount
+                                         shown = main.GameGrid(7, 1).Value
+                                     End Sub))
+        Assert.Equal(5, rows)
+        Assert.Equal("Afgemeld", shown)
+    End Sub
+
+    <Fact>
+    Public Sub ParcoursResultPrintsInRankingOrder()
+        Dim main As frmMain = ScoredSample()
+        Dim printed As String() = Nothing
+        Assert.Equal({1}, PreviewsOf(Sub() ClickOn(main.butPrint), Sub(p) printed = Order(main)))
+        Assert.Equal({"2", "1", "3"}, printed)
+        Assert.Equal({"1", "2", "3"}, Order(main))
+        Assert.Equal(0, main.PrintType)
+        Assert.Equal(66, main.ParcoursCompleted2("A V Vast Parcours", ""))
+    End Sub
+
+    <Fact>
+    Public Sub VeteransDayResultPrintsTheDayTotals()
+        Dim main As frmMain = ScoredSample()
+        main.dataGridMain(frmMain.ggColumnTime, 5).Value = "20"
+        ClickOn(main.HercalculeerPuntenToolStripMenuItem)
+        Dim totals As String() = Nothing
+        Dim pages = PreviewsOf(Sub() ClickOn(main.PrintVeteranenDaguitslagToolStripMenuItem),
+                               Sub(p) If main.PrintType = 6 Then totals = main.GameGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value & "=" & r.Cells(frmMain.ggColumnPoints).Value)).ToArray)
+        Assert.Equal({1, 1}, pages)
+        Assert.Equal({"2=98", "1=45", "3=0"}, totals)
+    End Sub
+
+    <Fact>
+    Public Sub CombinedGroupPrintsBothGroupsOfTheClass()
+        Dim main As frmMain = ScoredSample()
+        main.comboGame.SelectedIndex = 3
+        Assert.Equal(1, main.GameGrid.RowCount)
+        Dim rows As Integer = 0
+        Assert.Equal({1}, PreviewsOf(Sub() ClickOn(main.PrintGecombineerdeUitslagToolStripMenuItem), Sub(p) rows = main.GameGrid.RowCount))
+        Assert.Equal(2, rows)
+        Assert.Equal(1, main.GameGrid.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub AllResultsPrintEachParcoursOnItsOwnPage()
+        Dim main As frmMain = ScoredSample()
+        Assert.Equal({9}, PreviewsOf(Sub() ClickOn(main.PrintAlleUitslagenToolStripMenuItem)))
+    End Sub
+
+    <Fact>
+    Public Sub ResultsSheetPrintsTheShownParcours()
+        Dim main As frmMain = ScoredSample()
+        Dim doc As Printing.PrintDocument = Nothing
+        Assert.Equal({1}, PreviewsOf(Sub() ClickOn(main.PrintUitslagenBladToolStripMenuItem), Sub(p) doc = p.Document))
+        Assert.Same(main.PrintDocumentResults, doc)
+    End Sub
+
+    <Fact>
+    Public Sub ChampionshipPrintsOrderOnTheStanding()
+        Dim main As frmMain = ScoredSample()
+        Dim printed As String() = Nothing
+        Dim printType As Integer
+        Assert.Equal({1}, PreviewsOf(Sub() ClickOn(main.butPrintChampionship),
+                                     Sub(p)
+                                         printed = main.GameGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value & ":" & r.Cells(1).Value)).ToArray
+                                         printType = main.PrintType
+                                     End Sub))
+        Assert.Equal(frmMain.ptResultsChampionship, printType)
+        Assert.Equal({"1:1", "2:3", ":2"}, printed)
+        Assert.Equal({1}, PreviewsOf(Sub() ClickOn(main.butPrintChampionshipStartlist), Sub(p) printType = main.PrintType))
+        Assert.Equal(frmMain.ptResultsChampionshipStartlist, printType)
+        Assert.Equal({"1", "2", "3"}, Order(main))
     End Sub
 End Class

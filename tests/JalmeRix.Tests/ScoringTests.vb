@@ -88,7 +88,8 @@ Public Class ScoringTests
         Dim order = Function() main.GameGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray
         ClickOn(main.SorteerOpRankingToolStripMenuItem)
         Assert.Equal({"2", "3", "1"}, order())
-        Assert.Equal("2 - Bert - Rex", main.comboPlayer.Text)
+        Assert.Equal("3 - Carla - Max", main.comboPlayer.Text)
+        Assert.Equal("30", main.txtTime.Text)
         ClickOn(main.SorteerOpStartnummerToolStripMenuItem)
         Assert.Equal({"1", "2", "3"}, order())
 

@@ -14,6 +14,14 @@ Public Module TestSupport
     Public Function StartMain() As frmMain
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", ConfigHome)
         If IO.Directory.Exists(ConfigHome) Then IO.Directory.Delete(ConfigHome, True)
+        ' The program reads its data folder beside the program, which for the tests is the host.
+        Dim sData As String = IO.Path.Combine(Application.StartupPath, "data")
+        If Not IO.File.Exists(IO.Path.Combine(sData, "gamelogo.png")) Then
+            IO.Directory.CreateDirectory(sData)
+            For Each sFile As String In IO.Directory.GetFiles(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data"))
+                IO.File.Copy(sFile, IO.Path.Combine(sData, IO.Path.GetFileName(sFile)), True)
+            Next
+        End If
         Dim main As frmMain = My.MyProject.Forms.frmMain
         main.ConfigData = ConfigType.ReadConfig()
         main.ConfigData.displaylevel = -1
@@ -52,6 +60,7 @@ Public Class DialogCloser
     Implements IDisposable
     Private WithEvents Timer1 As New Timer With {.Interval = 100}
     Public ReadOnly Texts As New List(Of String)
+    Public Failure As Exception
     Public Answer As Func(Of Form, DialogResult) = Function(f) DialogResult.Cancel
 
     Public Sub New(Optional answer As Func(Of Form, DialogResult) = Nothing)
@@ -77,7 +86,12 @@ Public Class DialogCloser
 
     Private Sub AnswerDialog(f As Form)
         Texts.Add(AllText(f))
-        Dim result As DialogResult = Answer(f)
+        Dim result As DialogResult = DialogResult.Cancel
+        Try
+            result = Answer(f)
+        Catch ex As Exception
+            Failure = ex
+        End Try
         Answered.Remove(f)
         If result = DialogResult.OK AndAlso TypeOf f.AcceptButton Is Button Then
             CType(f.AcceptButton, Button).PerformClick()
@@ -90,6 +104,7 @@ Public Class DialogCloser
     Public Sub Dispose() Implements IDisposable.Dispose
         Timer1.Stop()
         Timer1.Dispose()
+        If Failure IsNot Nothing Then Throw New Exception("Answering a dialog failed", Failure)
     End Sub
 End Class
 
