@@ -1,7 +1,8 @@
 Public Class frmBackRestore
 
     Private Sub butBackupGamedata_Click(sender As Object, e As EventArgs) Handles butBackupGamedata.Click
-
+        txtStatus.Text = "Backup wordt verstuurd..."
+        frmMain.BackupGameData()
     End Sub
 
     Private Sub butCancel_Click(sender As Object, e As EventArgs) Handles butCancel.Click
@@ -18,6 +19,7 @@ Public Class frmBackRestore
             Dim plainpsk As String = enc.DecryptData(frmMain.ConfigData.appLicensePSK)
             txtLicPassphrase.Text = plainpsk
         End If
+        butBackupGamedata.Enabled = txtLicPassphrase.Text <> ""
 
         'Select the cancel button to make sure the user doesn't activate this form without reading the info message
         butCancel.Select()

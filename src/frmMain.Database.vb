@@ -244,6 +244,21 @@ Partial Public Class frmMain
     Public Function ExportResults(iFileName As String, iOnlyNK As Boolean) As Boolean
         UpdateGameGrid()
         RecalcAllGame(True)
+        Dim lines As List(Of String) = ResultLines(iOnlyNK)
+        Try
+            IO.File.WriteAllLines(iFileName, lines, System.Text.Encoding.UTF8)
+            WriteLogging(6, "Export; " & (lines.Count - 1) & " regels geschreven naar " & iFileName, "JalmeRix.Log", MessageBoxIcon.Information)
+            Return True
+        Catch ex As Exception
+            WriteLogging(3, "Export; " & iFileName & " kon niet worden geschreven: " & ex.Message, "JalmeRix.Log", MessageBoxIcon.Error)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The rows of dataGridMain (all, or only those marked NK) as CSV lines under a header line.
+    ''' </summary>
+    Public Function ResultLines(iOnlyNK As Boolean) As List(Of String)
         Dim lines As New List(Of String)
         Dim fields As New List(Of String)
         For iCol As Integer = 0 To dataGridMain.ColumnCount - 1
@@ -258,14 +273,7 @@ Partial Public Class frmMain
             Next
             lines.Add(String.Join(";", fields))
         Next
-        Try
-            IO.File.WriteAllLines(iFileName, lines, System.Text.Encoding.UTF8)
-            WriteLogging(6, "Export; " & (lines.Count - 1) & " regels geschreven naar " & iFileName, "JalmeRix.Log", MessageBoxIcon.Information)
-            Return True
-        Catch ex As Exception
-            WriteLogging(3, "Export; " & iFileName & " kon niet worden geschreven: " & ex.Message, "JalmeRix.Log", MessageBoxIcon.Error)
-            Return False
-        End Try
+        Return lines
     End Function
 
     Private Sub AlleUitslagenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AlleUitslagenToolStripMenuItem.Click, NKUitslagenToolStripMenuItem.Click

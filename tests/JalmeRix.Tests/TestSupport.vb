@@ -27,7 +27,10 @@ Public Module TestSupport
         main.ConfigData.displaylevel = -1
         main.ConfigData.loglevel = 7
         main.AppStatus = 0
-        main.tabMain.Enabled = True
+        For Each item As Object In New Object() {main.tabMain, main.comboGame, main.comboPlayer, main.ImportToolStripMenuItem, main.ExportToolStripMenuItem,
+                                                 main.UploadUitslagenToolStripMenuItem, main.WedstrijdStatistiekenToolStripMenuItem, main.PrintToolStripMenuItem, main.BackupToolStripMenuItem1}
+            item.Enabled = True
+        Next
         main.dataGridPlayers.Rows.Clear()
         main.dataGridMain.Rows.Clear()
         My.MyProject.Forms.frmSettings.gridGameSettings.Rows.Clear()
