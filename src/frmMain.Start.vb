@@ -3,6 +3,7 @@ Partial Public Class frmMain
 
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles Me.Load
         ConfigData = ConfigType.ReadConfig()
+        If Not IO.File.Exists(ConfigType.ConfigFileName()) Then ConfigData.WriteConfig()
         WriteLogging(6, "App; Start " & My.Application.Info.Description & " v" & My.Application.Info.Version.ToString, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
         AppSettingsOverride(False, False)
         SetNumUpDownValues()
@@ -16,9 +17,17 @@ Partial Public Class frmMain
     Private Sub frmMain_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         LoadLicenseFile()
         LicenseDecoding(True)
+        ShowAPIMenu()
         ReadInventoryDBFile("")
         ClearFields()
         EnableInputObjects(False)
+    End Sub
+
+    ''' <summary>
+    ''' The API menu shows where the licence's features (comboAppFeatures) have the API, the
+    ''' installer list where they have its management too.
+    ''' </summary>
+    Public Sub ShowAPIMenu()
         APIToolStripMenuItem.Visible = AppStatus <= 10 And frmSettings.comboAppFeatures.SelectedIndex >= 1
         ListInstallerFilesToolStripMenuItem.Visible = AppStatus <= 10 And frmSettings.comboAppFeatures.SelectedIndex >= 2
     End Sub

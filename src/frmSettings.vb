@@ -60,6 +60,7 @@ Public Class frmSettings
             cfg.LicenseHash = ""
             frmMain.LoadLicenseFile()
             frmMain.LicenseDecoding(True)
+            frmMain.ShowAPIMenu()
         End If
         DialogResult = DialogResult.OK
     End Sub

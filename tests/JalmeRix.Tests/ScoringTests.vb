@@ -137,6 +137,25 @@ Public Class ScoringTests
     End Sub
 
     <Fact>
+    Public Sub TextSizeAndAutoHideChangeTheGrid()
+        Dim main As frmMain = ShowFirstParcours()
+        Dim sngSize As Single = main.GameGrid.Font.Size
+        ClickOn(main.butSizeUp)
+        Assert.Equal(sngSize + 1, main.GameGrid.Font.Size)
+        Assert.Equal("Tekst grootte " & CInt(sngSize + 1), main.labTextSize.Text)
+        ClickOn(main.butSizeDown)
+        Assert.Equal(sngSize, main.GameGrid.Font.Size)
+
+        Dim tick = GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        tick.Invoke(main.TimerAutoHide, {EventArgs.Empty})
+        Assert.True(main.GameGrid.Columns(frmMain.ggColumnPoints).Visible)
+        main.ConfigData.AutoHidePoints = True
+        tick.Invoke(main.TimerAutoHide, {EventArgs.Empty})
+        Assert.False(main.GameGrid.Columns(frmMain.ggColumnPoints).Visible)
+        main.HideGameGridPoints(True)
+    End Sub
+
+    <Fact>
     Public Sub PointsRuleBranches()
         Dim main As frmMain = StartMain()
         Dim tf As Integer

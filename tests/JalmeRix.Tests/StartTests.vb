@@ -47,4 +47,24 @@ Public Class StartTests
         End Using
         Assert.False(main.ImportToolStripMenuItem.Enabled)
     End Sub
+
+    <Fact>
+    Public Sub LicenceFileChosenInTheImportDialogIsChecked()
+        Dim main As frmMain = StartMain()
+        Dim sFile As String = IO.Path.Combine(ConfigHome, "nieuw.lic")
+        IO.Directory.CreateDirectory(ConfigHome)
+        IO.File.WriteAllText(sFile, New Simple3Des("code").EncryptData("Org"))
+        main.ConfigData.appLicensePSK = New Simple3Des(Environment.MachineName).EncryptData("andere code")
+        My.MyProject.Forms.frmImport.OpenLicenseFile.FileName = sFile
+        Using closer As New DialogCloser(Function(f)
+                                             If TypeOf f Is frmImport Then ClickOn(CType(f, frmImport).butImport)
+                                             Return If(TypeOf f Is frmImport, DialogResult.Cancel, DialogResult.OK)
+                                         End Function)
+            My.MyProject.Forms.frmImport.ShowDialog()
+        End Using
+        Assert.Equal(sFile, main.ConfigData.appLicenseFile)
+        Assert.Equal(sFile, ConfigType.ReadConfig().appLicenseFile)
+        Assert.Contains("License; License could not be read or wrong password", LogText())
+        Assert.False(main.tabMain.Enabled)
+    End Sub
 End Class
