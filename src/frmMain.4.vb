@@ -426,7 +426,7 @@ Partial Public Class frmMain
         GameGrid.Columns(11).Visible = cShow
         GameGrid.Columns(12).Visible = cShow
         GameGrid.Columns(ggColumnF).Visible = cShow
-        GameGrid.Columns(ggColumnW).Visible = cShow
+        GameGrid.Columns(ggColumnW).Visible = cShow And ConfigData.ShowRefused
         GameGrid.Columns(ggColumnCancelled).Visible = cShow
         GameGrid.Columns(ggColumnVak).Visible = cShow
         GameGrid.Columns(ggColumnDisk).Visible = cShow

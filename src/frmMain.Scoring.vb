@@ -151,13 +151,15 @@ Partial Public Class frmMain
                 dataGridMain(iCol, iMain).Value = GameGrid(iCol, r).Value
             Next
         End If
-        Dim iGame As Integer = comboGame.SelectedIndex
-        If iGame >= 0 And iGame < frmSettings.gridGameSettings.RowCount Then
-            frmSettings.gridGameSettings(1, iGame).Value = txtLength.Text
-            frmSettings.gridGameSettings(2, iGame).Value = txtSPT.Text
-            frmSettings.gridGameSettings(3, iGame).Value = txtMPT.Text
-            frmSettings.gridGameSettings(4, iGame).Value = txtKeurmeester.Text
-        End If
+        ' The parcours shown in labParcours; comboGame may already name the next one.
+        For iGame As Integer = 0 To frmSettings.gridGameSettings.RowCount - 1
+            If frmSettings.gridGameSettings(0, iGame).Value = labParcours.Text Then
+                frmSettings.gridGameSettings(1, iGame).Value = txtLength.Text
+                frmSettings.gridGameSettings(2, iGame).Value = txtSPT.Text
+                frmSettings.gridGameSettings(3, iGame).Value = txtMPT.Text
+                frmSettings.gridGameSettings(4, iGame).Value = txtKeurmeester.Text
+            End If
+        Next
         WriteInventoryDBFile(False, "")
     End Sub
 

@@ -1,5 +1,8 @@
 Public Class frmSettings
 
+    ' The passphrase as shown, to see whether OK changes it.
+    Private sShownPassphrase As String = ""
+
     ''' <summary>
     ''' Shows the settings of frmMain.ConfigData; the licence fields are filled by LicenseDecoding.
     ''' </summary>
@@ -15,9 +18,11 @@ Public Class frmSettings
         txtAPIUrl.Text = cfg.APIUrl
         txtLicenseFile.Text = cfg.appLicenseFile
         txtLicensePassphrase.Text = ""
+        sShownPassphrase = ""
         If cfg.appLicensePSK <> "" Then
             Try
                 txtLicensePassphrase.Text = New Simple3Des(My.Computer.Name).DecryptData(cfg.appLicensePSK)
+                sShownPassphrase = txtLicensePassphrase.Text
             Catch ex As System.Security.Cryptography.CryptographicException
                 WriteLogging(3, "Settings; Stored license password could not be read", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
             End Try
@@ -44,14 +49,11 @@ Public Class frmSettings
         cfg.displaylevel = CInt(nudDisplayLevel.Value)
         cfg.APIUrl = txtAPIUrl.Text
 
-        Dim sPSK As String = ""
-        If txtLicensePassphrase.Text <> "" Then sPSK = New Simple3Des(My.Computer.Name).EncryptData(txtLicensePassphrase.Text)
-        Dim blnLicenseChanged As Boolean = cfg.appLicenseFile <> txtLicenseFile.Text Or (cfg.appLicensePSK = "") <> (sPSK = "")
-        If Not blnLicenseChanged And cfg.appLicensePSK <> "" Then
-            blnLicenseChanged = New Simple3Des(My.Computer.Name).DecryptData(cfg.appLicensePSK) <> txtLicensePassphrase.Text
-        End If
+        Dim blnLicenseChanged As Boolean = cfg.appLicenseFile <> txtLicenseFile.Text Or sShownPassphrase <> txtLicensePassphrase.Text
         cfg.appLicenseFile = txtLicenseFile.Text
-        If blnLicenseChanged Then cfg.appLicensePSK = sPSK
+        If blnLicenseChanged Then
+            cfg.appLicensePSK = If(txtLicensePassphrase.Text = "", "", New Simple3Des(My.Computer.Name).EncryptData(txtLicensePassphrase.Text))
+        End If
         cfg.WriteConfig()
         WriteLogging(6, "Settings; Settings saved", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
 

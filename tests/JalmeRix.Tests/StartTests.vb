@@ -49,6 +49,51 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub SettingsDialogSavesAndAppliesTheSettings()
+        Dim main As frmMain = StartMain()
+        Using closer As New DialogCloser(Function(f)
+                                             If TypeOf f Is frmSettings Then
+                                                 Dim settings As frmSettings = CType(f, frmSettings)
+                                                 Assert.Equal(0, settings.TabControl1.SelectedIndex)
+                                                 settings.nudPrintZoom.Value = 80
+                                                 settings.chkShowRefused.Checked = False
+                                                 settings.txtLicensePassphrase.Text = "secretariaat"
+                                                 ClickOn(settings.butOK)
+                                                 Return DialogResult.None
+                                             End If
+                                             Return DialogResult.OK
+                                         End Function)
+            ClickOn(main.InstellingenToolStripMenuItem)
+            Assert.Contains("Licentie error", String.Join("|", closer.Texts))
+        End Using
+        Assert.Equal(80, main.ConfigData.PrintZoom)
+        Assert.False(main.GameGrid.Columns(frmMain.ggColumnW).Visible)
+        Assert.Equal(0D, main.nudRefused.Maximum)
+        Dim saved As ConfigType = ConfigType.ReadConfig()
+        Assert.Equal(80, saved.PrintZoom)
+        Assert.Equal("secretariaat", New Simple3Des(Environment.MachineName).DecryptData(saved.appLicensePSK))
+    End Sub
+
+    <Fact>
+    Public Sub AboutDialogOpensTheLicenceTab()
+        Dim main As frmMain = StartMain()
+        Dim iTab As Integer = -1
+        Using closer As New DialogCloser(Function(f)
+                                             If TypeOf f Is frmAbout Then
+                                                 Assert.Contains("3.4.3.0", CType(f, frmAbout).labVersion.Text)
+                                                 ClickOn(CType(f, frmAbout).butLicense)
+                                                 Return DialogResult.None
+                                             End If
+                                             If TypeOf f Is frmSettings Then iTab = CType(f, frmSettings).TabControl1.SelectedIndex
+                                             Return DialogResult.Cancel
+                                         End Function)
+            ClickOn(main.AboutToolStripMenuItem)
+        End Using
+        Assert.Equal(3, iTab)
+        Assert.Equal(0, main.AppStatus)
+    End Sub
+
+    <Fact>
     Public Sub LicenceFileChosenInTheImportDialogIsChecked()
         Dim main As frmMain = StartMain()
         Dim sFile As String = IO.Path.Combine(ConfigHome, "nieuw.lic")

@@ -57,7 +57,8 @@ End Module
 
 ''' <summary>
 ''' Answers every modal dialog that opens while it runs: Answer gets the dialog and may fill it
-''' in; the dialog is then closed with the result Answer returns. Texts keeps what each showed.
+''' in; the dialog is then closed with the result Answer returns (None: Answer closed it
+''' itself). Texts keeps what each showed.
 ''' </summary>
 Public Class DialogCloser
     Implements IDisposable
@@ -96,6 +97,7 @@ Public Class DialogCloser
             Failure = ex
         End Try
         Answered.Remove(f)
+        If result = DialogResult.None Then Return
         If result = DialogResult.OK AndAlso TypeOf f.AcceptButton Is Button Then
             CType(f.AcceptButton, Button).PerformClick()
         Else
