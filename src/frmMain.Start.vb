@@ -53,6 +53,26 @@ Partial Public Class frmMain
         LicentieToolStripMenuItem_Click(sender, e)
     End Sub
 
+    Private Sub DocumentatieToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DocumentatieToolStripMenuItem.Click
+        OpenBesideProgram("JalmeRix-Documentatie.pdf")
+    End Sub
+
+    Private Sub ImportTemplateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImportTemplateToolStripMenuItem.Click
+        OpenBesideProgram(If(ConfigData.ImportVersionCSV = 2, "Startlijst-Import-Template2.csv", "Startlijst-Import-Template.csv"))
+    End Sub
+
+    ''' <summary>
+    ''' Opens a file beside the program in its own application, as frmImport's links do.
+    ''' </summary>
+    Private Sub OpenBesideProgram(sName As String)
+        Dim sFile As String = IO.Path.Combine(Application.StartupPath, sName)
+        If IO.File.Exists(sFile) Then
+            Process.Start(sFile)
+        Else
+            WriteLogging(3, sName & " niet gevonden", "JalmeRix.Log", MessageBoxIcon.Exclamation)
+        End If
+    End Sub
+
     ''' <summary>
     ''' Applies the settings to the screen. With iFromScreen the printer choice on the scores tab
     ''' overrides the setting first; iLog writes the applied settings to the log.

@@ -75,6 +75,13 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub MissingDocumentationIsReported()
+        Dim main As frmMain = StartMain()
+        ClickOn(main.DocumentatieToolStripMenuItem)
+        Assert.Contains("3; JalmeRix-Documentatie.pdf niet gevonden", LogText())
+    End Sub
+
+    <Fact>
     Public Sub AboutDialogOpensTheLicenceTab()
         Dim main As frmMain = StartMain()
         Dim iTab As Integer = -1
