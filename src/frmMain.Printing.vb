@@ -23,10 +23,7 @@ Partial Public Class frmMain
         GameGrid.Rows.Clear()
         For iRow As Integer = 0 To dataGridMain.RowCount - 1
             If iFirst >= 0 AndAlso dataGridMain(7, iRow).Value = dataGridMain(7, iFirst).Value And dataGridMain(8, iRow).Value = dataGridMain(8, iFirst).Value And dataGridMain(10, iRow).Value = dataGridMain(10, iFirst).Value Then
-                Dim iNew As Integer = GameGrid.Rows.Add()
-                For iCol As Integer = 0 To GameGrid.ColumnCount - 1
-                    GameGrid(iCol, iNew).Value = dataGridMain(iCol, iRow).Value
-                Next
+                AddGameGridRow(iRow)
             End If
         Next
         PrintType = ptResultsCombinedGroup

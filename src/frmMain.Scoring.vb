@@ -94,12 +94,7 @@ Partial Public Class frmMain
 
         GameGrid.Rows.Clear()
         For iRow As Integer = 0 To dataGridMain.RowCount - 1
-            If ParcoursName(dataGridMain, iRow) = sParcours Then
-                Dim iNew As Integer = GameGrid.Rows.Add()
-                For iCol As Integer = 0 To GameGrid.ColumnCount - 1
-                    GameGrid(iCol, iNew).Value = dataGridMain(iCol, iRow).Value
-                Next
-            End If
+            If ParcoursName(dataGridMain, iRow) = sParcours Then AddGameGridRow(iRow)
         Next
         PlayerIndex = 0
         GameValueCheck(True, False)
@@ -107,6 +102,16 @@ Partial Public Class frmMain
         SortOnStartnumber(False)
         RecalcCurrentGame()
         ShowParcoursProgress()
+    End Sub
+
+    ''' <summary>
+    ''' Adds a copy of dataGridMain row iMainRow to GameGrid.
+    ''' </summary>
+    Private Sub AddGameGridRow(iMainRow As Integer)
+        Dim iNew As Integer = GameGrid.Rows.Add()
+        For iCol As Integer = 0 To GameGrid.ColumnCount - 1
+            GameGrid(iCol, iNew).Value = dataGridMain(iCol, iMainRow).Value
+        Next
     End Sub
 
     Private Sub comboPlayer_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboPlayer.SelectedIndexChanged
