@@ -129,7 +129,7 @@ Partial Public Class frmMain
         chkCancelled.Checked = GameGrid(ggColumnCancelled, r).Value = "1"
         CalcPoints(False)
         butBack.Enabled = txtTime.Enabled And PlayerIndex > 0
-        If r < GameGrid.RowCount Then GameGrid.CurrentCell = GameGrid(1, r)
+        GameGrid.CurrentCell = GameGrid(1, r)
         ColorCodingGrid(r)
         txtTime.Focus()
     End Sub
