@@ -39,19 +39,6 @@ Public Class frmImport
         End If
     End Sub
 
-    ''' <summary>
-    ''' A new licence file from the secretariat replaces the one in the settings and is checked.
-    ''' </summary>
-    Private Sub butImport_Click(sender As Object, e As EventArgs) Handles butImport.Click
-        If OpenLicenseFile.ShowDialog() = DialogResult.OK Then
-            frmMain.ConfigData.appLicenseFile = OpenLicenseFile.FileName
-            frmMain.ConfigData.WriteConfig()
-            frmMain.LoadLicenseFile()
-            frmMain.LicenseDecoding(True)
-            frmMain.ShowAPIMenu()
-        End If
-    End Sub
-
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         ' The file may have been removed since the form loaded. The link then disables itself
         ' instead of starting a missing file.

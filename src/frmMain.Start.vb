@@ -33,12 +33,14 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Checks a valid licence again, so one that runs out during the day locks the program.
+    ''' Checks a valid licence again while the program is idle, so one that runs out during the
+    ''' day locks the program.
     ''' </summary>
     Private Sub TimerLicense_Tick(sender As Object, e As EventArgs) Handles TimerLicense.Tick
-        If AppStatus < 10 Then
+        If AppStatus = 0 Then
             LoadLicenseFile()
             LicenseDecoding(False)
+            ShowAPIMenu()
         End If
     End Sub
 

@@ -101,22 +101,66 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub LicenceFileChosenInTheImportDialogIsChecked()
+    Public Sub TextEncryptedWithTheDocumentedDerivationDecrypts()
+        Dim des As New TripleDESCryptoServiceProvider
+        Dim keyHash() As Byte = New SHA1CryptoServiceProvider().ComputeHash(Text.Encoding.Unicode.GetBytes("sleutel"))
+        ReDim Preserve keyHash(23)
+        Dim ivHash() As Byte = New SHA1CryptoServiceProvider().ComputeHash(Text.Encoding.Unicode.GetBytes(""))
+        ReDim Preserve ivHash(7)
+        des.Key = keyHash
+        des.IV = ivHash
+        Dim plain() As Byte = Text.Encoding.Unicode.GetBytes("Organisator" & vbTab & "Wedstrijd")
+        Dim sCipher As String = Convert.ToBase64String(des.CreateEncryptor().TransformFinalBlock(plain, 0, plain.Length))
+        Assert.Equal("Organisator" & vbTab & "Wedstrijd", New Simple3Des("sleutel").DecryptData(sCipher))
+    End Sub
+
+    <Fact>
+    Public Sub FileThatIsNoLicenceIsRefusedAndTheProgramStartsAgain()
         Dim main As frmMain = StartMain()
-        Dim sFile As String = IO.Path.Combine(ConfigHome, "nieuw.lic")
+        Dim sFile As String = IO.Path.Combine(ConfigHome, "geen.lic")
         IO.Directory.CreateDirectory(ConfigHome)
-        IO.File.WriteAllText(sFile, New Simple3Des("code").EncryptData("Org"))
-        main.ConfigData.appLicensePSK = New Simple3Des(Environment.MachineName).EncryptData("andere code")
-        My.MyProject.Forms.frmImport.OpenLicenseFile.FileName = sFile
+        IO.File.WriteAllText(sFile, "Dit is geen licentie")
         Using closer As New DialogCloser(Function(f)
-                                             If TypeOf f Is frmImport Then ClickOn(CType(f, frmImport).butImport)
-                                             Return If(TypeOf f Is frmImport, DialogResult.Cancel, DialogResult.OK)
+                                             If TypeOf f Is frmSettings Then
+                                                 CType(f, frmSettings).txtLicenseFile.Text = sFile
+                                                 CType(f, frmSettings).txtLicensePassphrase.Text = "secretariaat"
+                                                 ClickOn(CType(f, frmSettings).butOK)
+                                                 Return DialogResult.None
+                                             End If
+                                             Return DialogResult.OK
                                          End Function)
-            My.MyProject.Forms.frmImport.ShowDialog()
+            ClickOn(main.LicentieToolStripMenuItem)
+            Assert.Contains("Licentie error", String.Join("|", closer.Texts))
         End Using
-        Assert.Equal(sFile, main.ConfigData.appLicenseFile)
-        Assert.Equal(sFile, ConfigType.ReadConfig().appLicenseFile)
         Assert.Contains("License; License could not be read or wrong password", LogText())
+        Assert.Equal(sFile, ConfigType.ReadConfig().appLicenseFile)
         Assert.False(main.tabMain.Enabled)
+
+        main.ConfigData = ConfigType.ReadConfig()
+        Using closer As New DialogCloser(Function(f) DialogResult.OK)
+            RaiseOn(main, "OnShown")
+            Assert.Contains("Licentie error", String.Join("|", closer.Texts))
+        End Using
+        Assert.Equal(11, main.AppStatus)
+    End Sub
+
+    <Fact>
+    Public Sub LicenceTimerChecksOnlyWhileIdleAndTheApiMenuFollows()
+        Dim main As frmMain = StartMain()
+        main.AppStatus = 2
+        Using closer As New DialogCloser(Function(f) DialogResult.OK)
+            RaiseOn(main.TimerLicense, "OnTick")
+            Assert.Empty(closer.Texts)
+        End Using
+        Assert.Equal(2, main.AppStatus)
+
+        main.AppStatus = 0
+        main.APIToolStripMenuItem.Available = True
+        Using closer As New DialogCloser(Function(f) DialogResult.OK)
+            RaiseOn(main.TimerLicense, "OnTick")
+            Assert.Contains("Licentie error", String.Join("|", closer.Texts))
+        End Using
+        Assert.Equal(11, main.AppStatus)
+        Assert.False(main.APIToolStripMenuItem.Available)
     End Sub
 End Class

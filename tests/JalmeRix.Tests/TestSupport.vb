@@ -119,7 +119,14 @@ Public Module UiSupport
     ''' to it.
     ''' </summary>
     Public Sub ClickOn(item As Object)
-        item.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(item, {EventArgs.Empty})
+        RaiseOn(item, "OnClick")
+    End Sub
+
+    ''' <summary>
+    ''' Raises an event of a control, form or timer through its On... method, as Windows Forms does.
+    ''' </summary>
+    Public Sub RaiseOn(item As Object, sMethod As String)
+        item.GetType().GetMethod(sMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(item, {EventArgs.Empty})
     End Sub
 
     ''' <summary>
