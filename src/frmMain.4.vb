@@ -283,7 +283,8 @@ Partial Public Class frmMain
         ' row with a fresh header.
         newpage = True
 
-        RecalcCurrentGame()
+        ' A start list leaves the stored runs as they are.
+        If PrintType <> ptStartlist Then RecalcCurrentGame()
 
         PrintPreviewDialog1.PrintPreviewControl.StartPage = 0
         PrintPreviewDialog1.PrintPreviewControl.Zoom = 1.0

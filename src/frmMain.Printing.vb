@@ -73,6 +73,7 @@ Partial Public Class frmMain
         UpdateGameGrid()
         RecalcCurrentGame()
         SortOnStartnumber(False)
+        PrintDocumentResults.DefaultPageSettings.Landscape = True
         If ConfigData.SelectPrinterDialog Then
             PrintDialog1.Document = PrintDocumentResults
             PrintDialog1.ShowDialog()
@@ -94,6 +95,8 @@ Partial Public Class frmMain
         If ConfigData.ShowRefused Then columns.Add(ggColumnW)
         columns.AddRange({ggColumnVak, ggColumnDisk, ggColumnML, ggColumnPoints})
         Dim widths As New Dictionary(Of Integer, Integer) From {{ggColumnHandler, 180}, {ggColumnDog, 150}}
+        ' The other columns share what is left of the width between the margins.
+        Dim iWidth As Integer = (e.MarginBounds.Width - widths(ggColumnHandler) - widths(ggColumnDog)) \ (columns.Count - widths.Count)
 
         Dim p3 As New Point(e.MarginBounds.Left, e.MarginBounds.Top - 10)
         e.Graphics.DrawString(frmSettings.txtOrganizer.Text & "  |  " & frmSettings.txtGameLocation.Text & "  |  " & frmSettings.txtGameDate.Text, labSPT.Font, Brushes.DarkBlue, p3)
@@ -110,7 +113,7 @@ Partial Public Class frmMain
             If iRow >= 0 And iRow < mRow Then Continue For
             Dim left As Integer = e.MarginBounds.Left
             For Each iCol As Integer In columns
-                Dim cellBounds As New Rectangle(left, top, If(widths.ContainsKey(iCol), widths(iCol), 70), rowHeight)
+                Dim cellBounds As New Rectangle(left, top, If(widths.ContainsKey(iCol), widths(iCol), iWidth), rowHeight)
                 Dim sText As String
                 If iRow < 0 Then
                     sText = GameGrid.Columns(iCol).HeaderText

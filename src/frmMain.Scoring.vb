@@ -116,6 +116,8 @@ Partial Public Class frmMain
 
     Private Sub comboPlayer_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboPlayer.SelectedIndexChanged
         If comboPlayer.SelectedIndex < 0 Or comboPlayer.SelectedIndex >= GameGrid.RowCount Then Exit Sub
+        ' The run of the entrant shown before is stored, unless the list was just rebuilt.
+        If PreviousPlayerIndex >= 0 Then UpdateGameGrid()
         PreviousPlayerIndex = PlayerIndex
         PlayerIndex = comboPlayer.SelectedIndex
         Dim r As Integer = PlayerIndex
@@ -180,6 +182,19 @@ Partial Public Class frmMain
         RecalcCurrentGame()
         ShowParcoursProgress()
         If comboPlayer.SelectedIndex > 0 Then comboPlayer.SelectedIndex -= 1
+    End Sub
+
+    ''' <summary>
+    ''' PgDn and PageUp do what butNext and butBack do, while those are enabled.
+    ''' </summary>
+    Private Sub frmMain_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.PageDown And butNext.Enabled Then
+            butNext_Click(butNext, EventArgs.Empty)
+            e.Handled = True
+        ElseIf e.KeyCode = Keys.PageUp And butBack.Enabled Then
+            butBack_Click(butBack, EventArgs.Empty)
+            e.Handled = True
+        End If
     End Sub
 
     Private Sub txtParcoursValue_Leave(sender As Object, e As EventArgs) Handles txtLength.Leave, txtSPT.Leave, txtMPT.Leave

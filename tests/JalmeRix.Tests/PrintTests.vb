@@ -58,6 +58,14 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub StartListPrintLeavesTheStoredRuns()
+        Dim main As frmMain = ScoredSample()
+        PreviewsOf(Sub() ClickOn(main.PrintStartLijstToolStripMenuItem))
+        Assert.Equal("2", main.dataGridMain(frmMain.ggColumnTimeFault, 3).Value)
+        Assert.Equal("48", main.dataGridMain(frmMain.ggColumnPoints, 3).Value)
+    End Sub
+
+    <Fact>
     Public Sub ParcoursResultPrintsInRankingOrder()
         Dim main As frmMain = ScoredSample()
         Dim printed As String() = Nothing
@@ -103,6 +111,23 @@ Public Class PrintTests
         Dim doc As Printing.PrintDocument = Nothing
         Assert.Equal({1}, PreviewsOf(Sub() ClickOn(main.PrintUitslagenBladToolStripMenuItem), Sub(p) doc = p.Document))
         Assert.Same(main.PrintDocumentResults, doc)
+
+        ' Drawn on a page of the document's size and orientation, nothing lies right of the margin.
+        Dim settings As Printing.PageSettings = doc.DefaultPageSettings
+        Dim pageSize As New Size(settings.PaperSize.Width, settings.PaperSize.Height)
+        If settings.Landscape Then pageSize = New Size(pageSize.Height, pageSize.Width)
+        Dim margins As New Rectangle(settings.Margins.Left, settings.Margins.Top, pageSize.Width - settings.Margins.Left - settings.Margins.Right, pageSize.Height - settings.Margins.Top - settings.Margins.Bottom)
+        Using page As New Bitmap(pageSize.Width, pageSize.Height), g As Graphics = Graphics.FromImage(page)
+            g.Clear(Color.White)
+            Dim args As New Printing.PrintPageEventArgs(g, margins, New Rectangle(Point.Empty, pageSize), settings)
+            GetType(Printing.PrintDocument).GetMethod("OnPrintPage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(doc, {args})
+            Assert.NotEqual(Color.White.ToArgb, page.GetPixel(margins.Right - 30, margins.Top + 90).ToArgb)
+            For x As Integer = margins.Right + 1 To pageSize.Width - 1
+                For y As Integer = margins.Top To margins.Bottom
+                    Assert.Equal(Color.White.ToArgb, page.GetPixel(x, y).ToArgb)
+                Next
+            Next
+        End Using
     End Sub
 
     <Fact>

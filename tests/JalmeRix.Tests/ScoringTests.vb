@@ -80,6 +80,35 @@ Public Class ScoringTests
     End Sub
 
     <Fact>
+    Public Sub ChoosingAnotherEntrantKeepsTheTypedRun()
+        Dim main As frmMain = ShowFirstParcours()
+        main.txtTime.Text = "28,4"
+        main.nudFault.Value = 2
+        main.comboPlayer.SelectedIndex = 1
+        Assert.Equal("28.4", main.dataGridMain(frmMain.ggColumnTime, 0).Value)
+        main.comboPlayer.SelectedIndex = 0
+        Assert.Equal("28,4", main.txtTime.Text)
+        Assert.Equal(2D, main.nudFault.Value)
+    End Sub
+
+    <Fact>
+    Public Sub PageDownAndPageUpMoveBetweenEntrants()
+        Dim main As frmMain = ShowFirstParcours()
+        Dim pressKey = Sub(key As Keys)
+                           Dim msg As Message = Message.Create(main.txtTime.Handle, &H100, New IntPtr(key), IntPtr.Zero)
+                           GetType(Control).GetMethod("ProcessKeyMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.txtTime, {msg})
+                       End Sub
+        main.txtTime.Text = "31"
+        pressKey(Keys.PageDown)
+        Assert.Equal(1, main.comboPlayer.SelectedIndex)
+        Assert.Equal("31", main.dataGridMain(frmMain.ggColumnTime, 0).Value)
+        pressKey(Keys.PageUp)
+        Assert.Equal(0, main.comboPlayer.SelectedIndex)
+        pressKey(Keys.PageUp)
+        Assert.Equal(0, main.comboPlayer.SelectedIndex)
+    End Sub
+
+    <Fact>
     Public Sub SortingReordersTheGrid()
         Dim main As frmMain = ShowFirstParcours()
         EnterRun(main, "40", 0)
