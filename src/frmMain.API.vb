@@ -84,10 +84,11 @@ Partial Public Class frmMain
 
     Private Sub APIWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles APIWorker.RunWorkerCompleted
         APITimer.Stop()
-        If e.Cancelled Then
+        If e.Cancelled Or APITimeoutCount >= APITimeout Then
             ' APITimer gave up on this request already.
         ElseIf e.Error IsNot Nothing Then
             SetAPIOnline(False, e.Error.Message)
+            APIJobDone(APITask, "ERROR API offline: " & e.Error.Message)
         Else
             SetAPIOnline(True, "")
             APIWorkerResult = CStr(e.Result)
@@ -107,6 +108,7 @@ Partial Public Class frmMain
             APIWorker.CancelAsync()
             APIQueue.Clear()
             SetAPIOnline(False, "geen antwoord binnen " & APITimeout & " seconden")
+            APIJobDone(APITask, "ERROR API offline: geen antwoord binnen " & APITimeout & " seconden")
         End If
     End Sub
 
@@ -144,9 +146,10 @@ Partial Public Class frmMain
                     Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "JalmeRix-startlijst.csv")
                     IO.File.WriteAllText(sFile, sResult)
                     ClearFields()
+                    WriteInventoryDBFile(True, "")
                     If ImportPlayerFile(sFile, ConfigData.ImportVersionCSV) Then
-                        WriteInventoryDBFile(True, "")
                         LoadPlayerInfoFromDatabase()
+                        WriteInventoryDBFile(False, "")
                     End If
                 End If
             Case cAPIGETVersion

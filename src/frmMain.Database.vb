@@ -131,7 +131,8 @@ Partial Public Class frmMain
     ''' Chooses the start list with OpenImportFile and reads it into dataGridPlayers and, one row
     ''' per parcours, dataGridMain. Template version 1 holds start number, licence, handler, dog,
     ''' race, sex, traject, class and group; version 2 adds birth date, titles, notes and NK.
-    ''' A line that can't be read is logged and left out.
+    ''' A line that can't be read is logged and left out; a file from which no entrant is read
+    ''' leaves the game as it was.
     ''' </summary>
     Public Function ImportPlayerData() As Boolean
         If OpenImportFile.ShowDialog() <> DialogResult.OK Then Return False
@@ -147,8 +148,7 @@ Partial Public Class frmMain
             WriteLogging(3, "Import; " & iFileName & " kon niet worden gelezen: " & ex.Message, "JalmeRix.Log", MessageBoxIcon.Error)
             Return False
         End Try
-        dataGridPlayers.Rows.Clear()
-        dataGridMain.Rows.Clear()
+        Dim players As New List(Of String())
         Dim sErrors As String = ""
         For iLine As Integer = 0 To lines.Length - 1
             If Trim(lines(iLine)) = "" Or lines(iLine).StartsWith("Startnummer") Then Continue For
@@ -168,13 +168,20 @@ Partial Public Class frmMain
                 values(ggColumnQualifier) = Trim(fields(12))
             End If
             values(ggColumnCancelled) = "0"
-            AddPlayer(values)
+            players.Add(values)
         Next
+        If players.Count > 0 Then
+            dataGridPlayers.Rows.Clear()
+            dataGridMain.Rows.Clear()
+            For Each values As String() In players
+                AddPlayer(values)
+            Next
+        End If
         ShowNumberOfPlayers()
         If sErrors <> "" Then
             WriteLogging(3, "Import; Deze regels konden niet worden gelezen:" & vbNewLine & sErrors, "JalmeRix.Log", MessageBoxIcon.Exclamation)
         End If
-        Return dataGridPlayers.RowCount > 0
+        Return players.Count > 0
     End Function
 
     ''' <summary>

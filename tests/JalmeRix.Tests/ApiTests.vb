@@ -41,6 +41,24 @@ Public Class ApiTests
         Assert.False(Main.APIBusy())
     End Sub
 
+    ''' <summary>
+    ''' Sends the backup from the backup dialog and returns the status it shows after the API.
+    ''' </summary>
+    Private Function BackupStatus() As String
+        Dim status As String = ""
+        Using closer As New DialogCloser(Function(f)
+                                             Dim backup As frmBackRestore = CType(f, frmBackRestore)
+                                             Assert.True(backup.butBackupGamedata.Enabled)
+                                             ClickOn(backup.butBackupGamedata)
+                                             WaitForAPI()
+                                             status = backup.txtStatus.Text
+                                             Return DialogResult.Cancel
+                                         End Function)
+            ClickOn(Main.BackupToolStripMenuItem1)
+        End Using
+        Return status
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Server.Stop()
         My.MyProject.Forms.frmAPIOutput.Hide()
@@ -58,18 +76,7 @@ Public Class ApiTests
         Assert.StartsWith("1;1;L1;Anna;Bo;", scores(1))
         Assert.Equal("API online", Main.APIStatus.Text)
 
-        Dim status As String = ""
-        Using closer As New DialogCloser(Function(f)
-                                             Dim backup As frmBackRestore = CType(f, frmBackRestore)
-                                             Assert.True(backup.butBackupGamedata.Enabled)
-                                             ClickOn(backup.butBackupGamedata)
-                                             WaitForAPI()
-                                             status = backup.txtStatus.Text
-                                             Return DialogResult.Cancel
-                                         End Function)
-            ClickOn(Main.BackupToolStripMenuItem1)
-        End Using
-        Assert.StartsWith("Backup opgeslagen: OK backup 2", status)
+        Assert.StartsWith("Backup opgeslagen: OK backup 2", BackupStatus())
         Assert.Equal(5, IO.File.ReadAllLines(IO.Path.Combine(Folder, "store", "backup-0.txt")).Length)
 
         ClickOn(Main.APIDownloadScoresToolStripMenuItem)
@@ -149,5 +156,27 @@ Public Class ApiTests
         silent.Stop()
         Assert.Equal(frmMain.APITimeout, Main.APITimeoutCount)
         Assert.Contains("geen antwoord binnen 10 seconden", LogText())
+        Assert.Contains("Update; Versie niet opgehaald: ERROR API offline: geen antwoord binnen 10 seconden", LogText())
+    End Sub
+
+    <Fact>
+    Public Sub WithTheApiAwayTheBackupDialogShowsTheFailure()
+        Server.Stop()
+        Main.ConfigData.appLicensePSK = New Simple3Des(Environment.MachineName).EncryptData("secretariaat")
+        Dim started As Date = Now
+        Assert.StartsWith("Backup mislukt: ERROR API offline", BackupStatus())
+        Assert.InRange((Now - started).TotalSeconds, 0, frmMain.APITimeout)
+    End Sub
+
+    <Fact>
+    Public Sub DownloadedStartListCanBeUndoneByBackup()
+        Assert.True(ImportSample(Main))
+        IO.File.WriteAllText(IO.Path.Combine(Folder, "startlist.csv"), "9;L9;Ivo;Kas;Spaniel;Reu;A;C;;2018;;;")
+        Main.APIRequest(frmMain.cAPIGETGameData, "gamedata")
+        WaitForAPI()
+        Assert.Equal(1, Main.dataGridPlayers.RowCount)
+        ClickOn(Main.BackupToolStripMenuItem)
+        Assert.Equal(5, Main.dataGridPlayers.RowCount)
+        Assert.Equal("Anna", Main.dataGridPlayers(frmMain.ggColumnHandler, 0).Value)
     End Sub
 End Class

@@ -37,6 +37,23 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub StartListInTheWrongTemplateVersionLeavesTheGame()
+        Dim main As frmMain = StartMain()
+        Assert.True(ImportSample(main))
+        main.dataGridMain(frmMain.ggColumnTime, 0).Value = "28.5"
+        main.WriteInventoryDBFile(False, "")
+        Dim sBefore As String = IO.File.ReadAllText(main.DBFileName())
+        main.OpenImportFile.FileName = StartListFile(1, "7;L7;Gijs;Odin;Herder;Reu;A;C;")
+        Using closer As New DialogCloser(Function(f) DialogResult.OK)
+            ClickOn(main.WedstrijdDataToolStripMenuItem)
+        End Using
+        Assert.Contains("Regel 2: 7;L7;Gijs", LogText())
+        Assert.Equal(5, main.dataGridPlayers.RowCount)
+        Assert.Equal("28.5", main.dataGridMain(frmMain.ggColumnTime, 0).Value)
+        Assert.Equal(sBefore, IO.File.ReadAllText(main.DBFileName()))
+    End Sub
+
+    <Fact>
     Public Sub AddedAndEditedEntrantSurviveRestart()
         Dim main As frmMain = StartMain()
         Assert.True(ImportSample(main))
