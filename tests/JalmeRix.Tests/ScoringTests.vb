@@ -175,11 +175,10 @@ Public Class ScoringTests
         ClickOn(main.butSizeDown)
         Assert.Equal(sngSize, main.GameGrid.Font.Size)
 
-        Dim tick = GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        tick.Invoke(main.TimerAutoHide, {EventArgs.Empty})
+        RaiseOn(main.TimerAutoHide, "OnTick")
         Assert.True(main.GameGrid.Columns(frmMain.ggColumnPoints).Visible)
         main.ConfigData.AutoHidePoints = True
-        tick.Invoke(main.TimerAutoHide, {EventArgs.Empty})
+        RaiseOn(main.TimerAutoHide, "OnTick")
         Assert.False(main.GameGrid.Columns(frmMain.ggColumnPoints).Visible)
         main.HideGameGridPoints(True)
     End Sub
