@@ -54,12 +54,13 @@ Partial Public Class frmMain
             End If
             p3 = New Point(e.MarginBounds.Right - LogoImage.Width, e.MarginBounds.Top - 50)
             e.Graphics.DrawImage(LogoImage, p3)
+            LogoImage.Dispose()
             t = ""
             If frmSettings.chkCompetitionGame.Checked = False Then t = "  |  Fun wedstrijd"
             p3 = New Point(e.MarginBounds.Left, e.MarginBounds.Top - 10)
             e.Graphics.DrawString(frmSettings.txtOrganizer.Text & "  |  " & frmSettings.txtGameLocation.Text & "  |  " & frmSettings.txtGameDate.Text & t, labSPT.Font, Brushes.DarkBlue, p3)
 
-            p3.Y = e.MarginBounds.Top + ggColumnCancelled
+            p3.Y = e.MarginBounds.Top + 20
             Select Case PrintType
                 Case 1
                     e.Graphics.DrawString("Startlijst", labSPT.Font, Brushes.Black, p3)
@@ -256,7 +257,7 @@ Partial Public Class frmMain
                     mRow = counter + 1
                     ' The height of the row just printed stands in for the next row's height,
                     ' since that row has not been measured yet.
-                    If top + maxRowHeight > e.MarginBounds.Bottom Then
+                    If top + maxRowHeight > e.MarginBounds.Bottom And mRow < GameGrid.RowCount Then
                         'No room for the next row.
                         ' Set HasMorePages to True and then exit
                         e.HasMorePages = True

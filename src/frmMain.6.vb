@@ -43,6 +43,8 @@ Partial Public Class frmMain
     ''' while the dialog is open.
     ''' </summary>
     Private Sub dataGridPlayers_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dataGridPlayers.CellDoubleClick
+        ' A double click on a column header has no row to edit.
+        If e.RowIndex < 0 Then Exit Sub
         'Show all fields double clicked
         Dim MyHeaderCell As DataGridViewHeaderCell = frmEdit.GridPlayer.TopLeftHeaderCell
         For iCnt As Integer = 0 To dataGridPlayers.ColumnCount - 1
@@ -103,6 +105,8 @@ Partial Public Class frmMain
     ''' least three visible columns must therefore exist, and scores are recalculated after saving.
     ''' </summary>
     Private Sub dataGridMain_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dataGridMain.CellDoubleClick
+        ' A double click on a column header has no row to edit.
+        If e.RowIndex < 0 Then Exit Sub
         'Show all fields double clicked
         Dim MyHeaderCell As DataGridViewHeaderCell = frmEdit.GridPlayer.TopLeftHeaderCell
         For iCnt As Integer = 0 To dataGridMain.ColumnCount - 1
@@ -319,11 +323,13 @@ Partial Public Class frmMain
             ' the page.
             Dim logoimgSynelor As Image = Image.FromFile(IO.Path.Combine(Application.StartupPath, "data", "gamelogo.png"))
             If frmSettings.chkCompetitionGame.Checked = False Then
+                logoimgSynelor.Dispose()
                 logoimgSynelor = Image.FromFile(IO.Path.Combine(Application.StartupPath, "data", "applogo.png"))
             End If
 
             Dim ptlogo As New Point(e.MarginBounds.Right - logoimgSynelor.Width, e.MarginBounds.Top - 50)
             e.Graphics.DrawImage(logoimgSynelor, ptlogo)
+            logoimgSynelor.Dispose()
 
             ptlogo = New Point(e.MarginBounds.Left, e.MarginBounds.Top - 10)
             Dim strAddline As String = ""
@@ -333,7 +339,7 @@ Partial Public Class frmMain
             e.Graphics.DrawString(frmSettings.txtOrganizer.Text & "  |  " & frmSettings.txtGameLocation.Text & "  |  " & frmSettings.txtGameDate.Text & strAddline,
                 labSPT.Font, Brushes.DarkBlue, ptlogo)
 
-            ptlogo.Y = e.MarginBounds.Top + ggColumnCancelled
+            ptlogo.Y = e.MarginBounds.Top + 20
             Select Case PrintType
                 Case 1
                     e.Graphics.DrawString("Startlijst",
@@ -497,7 +503,7 @@ Partial Public Class frmMain
                     mRow = rowIndex + 1
 
                     ' If more lines exist, print another page.
-                    If Y + rowHeight > e.MarginBounds.Bottom Then
+                    If Y + rowHeight > e.MarginBounds.Bottom And mRow < GameGrid.RowCount Then
                         ' Break when one more row of the same height would cross the bottom
                         ' margin. Leaving here skips the course counter, so the next page
                         ' continues this course.

@@ -81,6 +81,15 @@ Public Class DatabaseTests
         End Using
         Assert.Equal("Anne", main.dataGridPlayers(frmMain.ggColumnHandler, 0).Value)
         Assert.Equal("Anne", main.dataGridMain(frmMain.ggColumnHandler, 1).Value)
+
+        ' A double click on a column header, row -1, opens no edit. Mono's grid fails before it
+        ' raises the event for a header, so the handlers are called as the grid calls them.
+        Using closer As New DialogCloser()
+            For Each sGrid As String In {"dataGridPlayers", "dataGridMain"}
+                GetType(frmMain).GetMethod(sGrid & "_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {Nothing, New DataGridViewCellEventArgs(1, -1)})
+            Next
+            Assert.Empty(closer.Texts)
+        End Using
         main.WriteInventoryDBFile(False, "")
 
         main.dataGridPlayers.Rows.Clear()

@@ -19,6 +19,25 @@ Public Class PrintTests
         Return pages
     End Function
 
+    ''' <summary>
+    ''' Previews the document again with the bottom margin set so that the page is full after a
+    ''' header and iRows rows of iHeight; the margins are put back afterwards.
+    ''' </summary>
+    Private Shared Function PagesWithRowsOnPage(doc As Printing.PrintDocument, iHeight As Integer, iRows As Integer) As Integer
+        Dim settings As Printing.PageSettings = doc.DefaultPageSettings
+        Dim saved As Printing.Margins = CType(settings.Margins.Clone(), Printing.Margins)
+        Dim pageHeight As Integer = If(settings.Landscape, settings.PaperSize.Width, settings.PaperSize.Height)
+        settings.Margins.Bottom = pageHeight - (settings.Margins.Top + 80 + (iRows + 1) * iHeight + iHeight \ 2)
+        ' Mono takes a landscape page's height from the left and right margins.
+        settings.Margins.Left = settings.Margins.Top
+        settings.Margins.Right = settings.Margins.Bottom
+        Try
+            Return PreviewPages(doc).Length
+        Finally
+            settings.Margins = saved
+        End Try
+    End Function
+
     Private Shared Function Order(main As frmMain) As String()
         Return main.GameGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray
     End Function
@@ -74,6 +93,12 @@ Public Class PrintTests
         Assert.Equal({"1", "2", "3"}, Order(main))
         Assert.Equal(0, main.PrintType)
         Assert.Equal(66, main.ParcoursCompleted2("A V Vast Parcours", ""))
+
+        ' The last entrant filling the page takes no further page.
+        Dim pages As Integer = 0
+        PreviewsOf(Sub() ClickOn(main.butPrint), Sub(p) pages = PagesWithRowsOnPage(p.Document, main.GameGrid.Rows(0).Height, 3))
+        Assert.Equal(1, pages)
+        Assert.DoesNotContain("mRow value to high", LogText())
     End Sub
 
     <Fact>
@@ -103,6 +128,12 @@ Public Class PrintTests
     Public Sub AllResultsPrintEachParcoursOnItsOwnPage()
         Dim main As frmMain = ScoredSample()
         Assert.Equal({9}, PreviewsOf(Sub() ClickOn(main.PrintAlleUitslagenToolStripMenuItem)))
+
+        ' The first parcours, of three entrants, filling its page takes no further page.
+        Dim pages As Integer = 0
+        PreviewsOf(Sub() ClickOn(main.PrintAlleUitslagenToolStripMenuItem), Sub(p) pages = PagesWithRowsOnPage(p.Document, main.GameGrid.Rows(0).Height, 3))
+        Assert.Equal(9, pages)
+        Assert.DoesNotContain("mRow value to high", LogText())
     End Sub
 
     <Fact>
