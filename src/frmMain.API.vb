@@ -44,7 +44,7 @@ Partial Public Class frmMain
         APITimeoutCount = 0
         APIStatus.Text = "API..."
         APITimer.Start()
-        WriteLogging(7, "API; " & If(APIBody Is Nothing, "GET ", "POST ") & APIWebCall, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
+        WriteLogging(cSyslogDebug, "API; " & If(APIBody Is Nothing, "GET ", "POST ") & APIWebCall, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
         APIWorker.RunWorkerAsync(New String() {APIWebCall, APIBody, If(ConfigData.appLicensePSK <> "", PrepAPIPasswordHash(), "")})
     End Sub
 
@@ -118,7 +118,7 @@ Partial Public Class frmMain
         APIOnlineLabel.Visible = bOnline
         If Not bOnline Then
             APIQueue.Clear()
-            WriteLogging(4, "API; Offline: " & APIWebCall & ": " & sReason, "JalmeRix.Log", MessageBoxIcon.Exclamation)
+            WriteLogging(cSyslogWarning, "API; Offline: " & APIWebCall & ": " & sReason, "JalmeRix.Log", MessageBoxIcon.Exclamation)
         End If
     End Sub
 
@@ -131,7 +131,7 @@ Partial Public Class frmMain
             Case cAPIGETAppLicense
                 If blnError Then
                     MsgBox("De licentie kon niet worden gedownload: " & sResult, MsgBoxStyle.Exclamation, "Licentie error")
-                    WriteLogging(3, "License; License download refused: " & sResult, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
+                    WriteLogging(cSyslogError, "License; License download refused: " & sResult, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
                 Else
                     If ConfigData.appLicenseFile = "" Then ConfigData.appLicenseFile = GetAppDataPath() & "\license.lic"
                     IO.File.WriteAllText(ConfigData.appLicenseFile, sResult)
@@ -141,7 +141,7 @@ Partial Public Class frmMain
                 End If
             Case cAPIGETGameData
                 If blnError Then
-                    WriteLogging(3, "API; Startlijst niet gedownload: " & sResult, "JalmeRix.Log", MessageBoxIcon.Exclamation)
+                    WriteLogging(cSyslogError, "API; Startlijst niet gedownload: " & sResult, "JalmeRix.Log", MessageBoxIcon.Exclamation)
                 Else
                     Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "JalmeRix-startlijst.csv")
                     IO.File.WriteAllText(sFile, sResult)
@@ -154,7 +154,7 @@ Partial Public Class frmMain
                 End If
             Case cAPIGETVersion
                 If blnError Then
-                    WriteLogging(3, "Update; Versie niet opgehaald: " & sResult, "JalmeRix.Log", MessageBoxIcon.Exclamation)
+                    WriteLogging(cSyslogError, "Update; Versie niet opgehaald: " & sResult, "JalmeRix.Log", MessageBoxIcon.Exclamation)
                 Else
                     Dim sMessage As String
                     Dim latest As Version = Nothing
@@ -165,15 +165,15 @@ Partial Public Class frmMain
                     Else
                         sMessage = "Deze versie (" & My.Application.Info.Version.ToString & ") is de laatste, de API heeft " & latest.ToString
                     End If
-                    WriteLogging(6, "Update; " & sMessage, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
+                    WriteLogging(cSyslogInformational, "Update; " & sMessage, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
                     MsgBox(sMessage, MsgBoxStyle.Information, "Check voor update")
                 End If
             Case cAPIPOSTAllScores
-                WriteLogging(If(blnError, 3, 6), "API; Upload uitslagen: " & sResult, "JalmeRix.Log", MessageBoxIcon.Information, MessageBoxButtons.OK, Not blnError)
+                WriteLogging(If(blnError, cSyslogError, cSyslogInformational), "API; Upload uitslagen: " & sResult, "JalmeRix.Log", MessageBoxIcon.Information, MessageBoxButtons.OK, Not blnError)
                 If Not blnError Then StatusStrip1.Items(0).Text = "Uitslagen geupload"
             Case cAPIPOSTCloudBackupScore
                 frmBackRestore.txtStatus.Text = If(blnError, "Backup mislukt: ", "Backup opgeslagen: ") & sResult
-                WriteLogging(If(blnError, 3, 6), "API; Backup: " & sResult, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
+                WriteLogging(If(blnError, cSyslogError, cSyslogInformational), "API; Backup: " & sResult, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
             Case cAPIGETTestData
                 ShowAPIOutput("Testplan", "<html><body><pre>" & Net.WebUtility.HtmlEncode(sResult) & "</pre></body></html>")
             Case cAPIGETScores

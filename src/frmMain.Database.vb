@@ -65,7 +65,7 @@ Partial Public Class frmMain
             IO.File.WriteAllLines(If(iFileName = "", DBFileName(), iFileName), lines)
             Return True
         Catch ex As Exception
-            WriteLogging(3, "Database; Could not write " & If(iFileName = "", DBFileName(), iFileName) & ": " & ex.Message, "JalmeRix.Log", MessageBoxIcon.Error)
+            WriteLogging(cSyslogError, "Database; Could not write " & If(iFileName = "", DBFileName(), iFileName) & ": " & ex.Message, "JalmeRix.Log", MessageBoxIcon.Error)
             Return False
         End Try
     End Function
@@ -77,12 +77,12 @@ Partial Public Class frmMain
     Public Function ReadInventoryDBFile(iFileName As String) As Boolean
         If iFileName = "" Then iFileName = DBFileName()
         If Not IO.File.Exists(iFileName) Then
-            WriteLogging(6, "Database; No database file " & iFileName, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
+            WriteLogging(cSyslogInformational, "Database; No database file " & iFileName, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
             Return False
         End If
         Dim lines() As String = IO.File.ReadAllLines(iFileName)
         If lines.Length = 0 OrElse Not lines(0).StartsWith("JalmeRix database") Then
-            WriteLogging(3, "Database; " & iFileName & " is not a database file", "JalmeRix.Log", MessageBoxIcon.Error)
+            WriteLogging(cSyslogError, "Database; " & iFileName & " is not a database file", "JalmeRix.Log", MessageBoxIcon.Error)
             Return False
         End If
         Dim grid As DataGridView = Nothing
@@ -117,7 +117,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub BackupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackupToolStripMenuItem.Click
         If Not IO.File.Exists(DBBackupFileName()) Then
-            WriteLogging(4, "Database; Er is geen backup om terug te zetten", "JalmeRix.Log", MessageBoxIcon.Exclamation)
+            WriteLogging(cSyslogWarning, "Database; Er is geen backup om terug te zetten", "JalmeRix.Log", MessageBoxIcon.Exclamation)
             Exit Sub
         End If
         EnableInputObjects(False)
@@ -145,7 +145,7 @@ Partial Public Class frmMain
         Try
             lines = IO.File.ReadAllLines(iFileName, System.Text.Encoding.UTF8)
         Catch ex As Exception
-            WriteLogging(3, "Import; " & iFileName & " kon niet worden gelezen: " & ex.Message, "JalmeRix.Log", MessageBoxIcon.Error)
+            WriteLogging(cSyslogError, "Import; " & iFileName & " kon niet worden gelezen: " & ex.Message, "JalmeRix.Log", MessageBoxIcon.Error)
             Return False
         End Try
         Dim players As New List(Of String())
@@ -179,7 +179,7 @@ Partial Public Class frmMain
         End If
         ShowNumberOfPlayers()
         If sErrors <> "" Then
-            WriteLogging(3, "Import; Deze regels konden niet worden gelezen:" & vbNewLine & sErrors, "JalmeRix.Log", MessageBoxIcon.Exclamation)
+            WriteLogging(cSyslogError, "Import; Deze regels konden niet worden gelezen:" & vbNewLine & sErrors, "JalmeRix.Log", MessageBoxIcon.Exclamation)
         End If
         Return players.Count > 0
     End Function
@@ -206,7 +206,7 @@ Partial Public Class frmMain
     Private Sub butAdd_Click(sender As Object, e As EventArgs) Handles butAdd.Click
         Dim iNext As Integer = 1
         For iRow As Integer = 0 To dataGridPlayers.RowCount - 1
-            iNext = Math.Max(iNext, Val(dataGridPlayers(1, iRow).Value & "") + 1)
+            iNext = Math.Max(iNext, Val(dataGridPlayers(ggColumnStartNumber, iRow).Value & "") + 1)
         Next
         For iCnt As Integer = 0 To dataGridPlayers.ColumnCount - 1
             If dataGridPlayers.Columns(iCnt).Visible = True Then
@@ -226,7 +226,7 @@ Partial Public Class frmMain
             Next
             If values(ggColumnCancelled) = "" Then values(ggColumnCancelled) = "0"
             If Not IsNumeric(values(ggColumnStartNumber)) Or values(ggColumnTraject) = "" Or values(ggColumnClass) = "" Then
-                WriteLogging(3, "Handler/hond niet toegevoegd: startnummer, traject en klasse zijn nodig", "JalmeRix.Log", MessageBoxIcon.Exclamation)
+                WriteLogging(cSyslogError, "Handler/hond niet toegevoegd: startnummer, traject en klasse zijn nodig", "JalmeRix.Log", MessageBoxIcon.Exclamation)
             Else
                 AddPlayer(values)
                 Dim saved As New Dictionary(Of String, Object())
@@ -254,10 +254,10 @@ Partial Public Class frmMain
         Dim lines As List(Of String) = ResultLines(iOnlyNK)
         Try
             IO.File.WriteAllLines(iFileName, lines, System.Text.Encoding.UTF8)
-            WriteLogging(6, "Export; " & (lines.Count - 1) & " regels geschreven naar " & iFileName, "JalmeRix.Log", MessageBoxIcon.Information)
+            WriteLogging(cSyslogInformational, "Export; " & (lines.Count - 1) & " regels geschreven naar " & iFileName, "JalmeRix.Log", MessageBoxIcon.Information)
             Return True
         Catch ex As Exception
-            WriteLogging(3, "Export; " & iFileName & " kon niet worden geschreven: " & ex.Message, "JalmeRix.Log", MessageBoxIcon.Error)
+            WriteLogging(cSyslogError, "Export; " & iFileName & " kon niet worden geschreven: " & ex.Message, "JalmeRix.Log", MessageBoxIcon.Error)
             Return False
         End Try
     End Function

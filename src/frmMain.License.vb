@@ -1,10 +1,7 @@
 Imports System.Drawing.Printing
 Imports System.Threading
 
-Imports JalmeRix.Classes
 Imports JalmeRix.frmSettings
-Imports JalmeRix.frmSelPrinter
-Imports JalmeRix.Common
 Imports System.IO
 Imports System.IO.Compression
 

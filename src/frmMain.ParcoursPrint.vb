@@ -1,15 +1,8 @@
-Imports JalmeRix.ConfigData.ExportSheet
 Imports System.IO
 Imports System.ComponentModel
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
-
-    Function GetAppDataPath() As String
-        ' Roaming application data folder plus "JalmeRix"; the folder is not created here.
-        Return System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\JalmeRix"
-
-    End Function
 
     Function GetDocsDataPath() As String
         Return System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
@@ -27,8 +20,7 @@ Partial Public Class frmMain
 
         ' Row output starts 80 below the top margin. The logo sits at Top - 50, the event line at
         ' Top - 10 and the parcours line at Top + 50.
-        Dim top As Integer = e.MarginBounds.Top
-        top += 80
+        Dim top As Integer = e.MarginBounds.Top + 80
 
         Dim cellBounds As Rectangle
         Dim left As Integer
@@ -62,9 +54,9 @@ Partial Public Class frmMain
 
             p3.Y = e.MarginBounds.Top + 20
             Select Case PrintType
-                Case 1
+                Case ptStartlist
                     e.Graphics.DrawString("Startlijst", labSPT.Font, Brushes.Black, p3)
-                Case 2 'Output Parcours results
+                Case ptResults 'Output Parcours results
                     If txtKeurmeester.Text <> "" Then
                         e.Graphics.DrawString(comboGame.Text & "  |  Keurmeester: " & txtKeurmeester.Text, labSPT.Font, Brushes.Black, p3)
                     Else
@@ -78,13 +70,13 @@ Partial Public Class frmMain
                     p3.Y = e.MarginBounds.Top + 50
                     e.Graphics.DrawString("Lengte: " & txtLength.Text & " meter  |  SPT: " & txtSPT.Text & " seconden  |  MPT: " & txtMPT.Text & " seconden" & t, labKeurmeester.Font, Brushes.DarkBlue, p3)
 
-                Case 5
+                Case ptResultsChampionshipStartlist
                     ' These titles read columns 7 to 9 of the first grid row, so the grid needs at
                     ' least one row.
-                    e.Graphics.DrawString(GameGrid(7, 0).Value & " " & GameGrid(8, 0).Value & " " & GameGrid(9, 0).Value & "  |  NK Finale wedstrijd startlijst / tussenstand", labSPT.Font, Brushes.Black, p3)
-                Case 4
-                    e.Graphics.DrawString(GameGrid(7, 0).Value & " " & GameGrid(8, 0).Value & " " & GameGrid(9, 0).Value & "  |  NK Uitslag", labSPT.Font, Brushes.Black, p3)
-                Case 6
+                    e.Graphics.DrawString(GameGrid(ggColumnTraject, 0).Value & " " & GameGrid(ggColumnClass, 0).Value & " " & GameGrid(ggColumnGroup, 0).Value & "  |  NK Finale wedstrijd startlijst / tussenstand", labSPT.Font, Brushes.Black, p3)
+                Case ptResultsChampionship
+                    e.Graphics.DrawString(GameGrid(ggColumnTraject, 0).Value & " " & GameGrid(ggColumnClass, 0).Value & " " & GameGrid(ggColumnGroup, 0).Value & "  |  NK Uitslag", labSPT.Font, Brushes.Black, p3)
+                Case ptResultsVeterans
                     Dim sTitle As String()
                     sTitle = comboGame.Text.Split(" ")
                     If txtKeurmeester.Text <> "" Then
@@ -114,7 +106,7 @@ Partial Public Class frmMain
 
             ' Clamps mRow to the last row index, e.g. 12 rows lowers a stale mRow of 15 to 11.
             If mRow > GameGrid.RowCount - 1 Then
-                WriteLogging(3, "Error; mRow value to high (" & mRow & "), lowering to max (" & GameGrid.RowCount - 1 & ")", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, False)
+                WriteLogging(cSyslogError, "Error; mRow value to high (" & mRow & "), lowering to max (" & GameGrid.RowCount - 1 & ")", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, False)
                 mRow = GameGrid.RowCount - 1
             End If
             currentRow = GameGrid.Rows(mRow)
@@ -126,7 +118,7 @@ Partial Public Class frmMain
                 If cell.Visible Then
                     ' Widths are the on-screen cell width scaled by PrintZoom percent, e.g. 150
                     ' pixels at PrintZoom 90 gives 135.
-                    If cell.ColumnIndex = 3 Or cell.ColumnIndex = 4 Or cell.ColumnIndex = 11 Or cell.ColumnIndex = 22 Then
+                    If cell.ColumnIndex = ggColumnHandler Or cell.ColumnIndex = ggColumnDog Or cell.ColumnIndex = ggColumnTime Or cell.ColumnIndex = ggColumnTitles Then
                         width = CInt(cell.Size.Width * (ConfigData.PrintZoom / 100)) + 20
                         cellBounds = New Rectangle(left, top,
                                                    width, cell.Size.Height)
@@ -185,13 +177,12 @@ Partial Public Class frmMain
 
             ' Withdrawn entrants are left out of every print except the start list, where they are
             ' printed struck through.
-            If GameGrid(ggColumnCancelled, counter).Value <> "1" Or PrintType = 1 Then
+            If GameGrid(ggColumnCancelled, counter).Value <> "1" Or PrintType = ptStartlist Then
                 ' The NK result (PrintType 4) prints only rows whose column 24 is "NK".
-                If PrintType <> 4 Or (PrintType = 4 And GameGrid(24, counter).Value = "NK") Then
+                If PrintType <> ptResultsChampionship Or (PrintType = ptResultsChampionship And GameGrid(ggColumnQualifier, counter).Value = "NK") Then
                     currentRow = GameGrid.Rows(counter)
                     left = e.MarginBounds.Left
                     maxRowHeight = 0
-                    left = e.MarginBounds.Left
 
                     'Print each visible cell
                     For Each cell As DataGridViewCell In currentRow.Cells
@@ -201,7 +192,7 @@ Partial Public Class frmMain
                             ' same as in the header loop. Both formulas must stay equal or headers
                             ' and data drift apart. Example: a 100-pixel cell at PrintZoom 80
                             ' prints 80 + 20 = 100 wide.
-                            If cell.ColumnIndex = 3 Or cell.ColumnIndex = 4 Or cell.ColumnIndex = 11 Or cell.ColumnIndex = 22 Then
+                            If cell.ColumnIndex = ggColumnHandler Or cell.ColumnIndex = ggColumnDog Or cell.ColumnIndex = ggColumnTime Or cell.ColumnIndex = ggColumnTitles Then
                                 width = CInt(cell.Size.Width * (ConfigData.PrintZoom / 100)) + 20
                                 cellBounds = New Rectangle(left, top, width, cell.Size.Height)
                             Else
@@ -227,14 +218,14 @@ Partial Public Class frmMain
                             End Select
 
                             'Print specified columns
-                            If PrintType <> 1 And PrintType <> 5 And GameGrid(19, counter).Value = "0" Then
+                            If PrintType <> ptStartlist And PrintType <> ptResultsChampionshipStartlist And GameGrid(ggColumnPoints, counter).Value = "0" Then
                                 e.Graphics.DrawString(cell.FormattedValue.ToString, GameGrid.Font, Brushes.DarkGray, cellBounds, format)
                             Else
                                 e.Graphics.DrawString(cell.FormattedValue.ToString, GameGrid.Font, Brushes.Black, cellBounds, format)
                                 labStrikethrough.Font = New Font(GameGrid.Font, FontStyle.Strikeout)
                                 ' On the start list a withdrawn row gets a grey struck-through
                                 ' copy drawn over the black text.
-                                If PrintType = 1 And GameGrid(ggColumnCancelled, counter).Value = "1" Then
+                                If PrintType = ptStartlist And GameGrid(ggColumnCancelled, counter).Value = "1" Then
                                     e.Graphics.DrawString(cell.FormattedValue.ToString, labStrikethrough.Font, Brushes.Gray, cellBounds, format)
                                 End If
                             End If
@@ -343,7 +334,7 @@ Partial Public Class frmMain
             If AppStatus < 10 Then AppStatus = 0
             ' PrintType must be back at 0 before ResetGameGridView, which picks the editing layout
             ' from it.
-            PrintType = 0
+            PrintType = ptApplication
             ResetGameGridView(True)
             SortOnStartnumber(False)
             Me.Cursor = Cursors.Default
@@ -354,7 +345,7 @@ Partial Public Class frmMain
 
     End Sub
     Private Sub PrintParcoursUitslagToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintParcoursUitslagToolStripMenuItem.Click, butPrint.Click
-        PrintType = 2
+        PrintType = ptResults
         PrintCombinedGroup = False
         PrintParcoursUitslag()
 
@@ -368,9 +359,9 @@ Partial Public Class frmMain
             GameGrid.Rows.Clear()
 
             For drow As Integer = 0 To dataGridMain.RowCount - 1
-                Dim ProgLevel As String = dataGridMain.Item(10, drow).Value
+                Dim ProgLevel As String = dataGridMain.Item(ggColumnParcours, drow).Value
                 ' Only entrants at the same level as the first row of dataGridMain are copied.
-                If ProgLevel = dataGridMain.Item(10, 0).Value Then
+                If ProgLevel = dataGridMain.Item(ggColumnParcours, 0).Value Then
                     GameGrid.Rows.Add()
                     For gcol As Integer = 0 To GameGrid.ColumnCount - 1
                         ' Columns are copied by index, so dataGridMain needs at least as many
@@ -378,7 +369,7 @@ Partial Public Class frmMain
                         GameGrid(gcol, gridRow).Value = dataGridMain(gcol, drow).Value
                         ' The check runs after every copied column, so column 7 ends as "Afgemeld"
                         ' whichever of the two columns is copied first.
-                        If GameGrid(ggColumnCancelled, gridRow).Value = "1" Then GameGrid(7, gridRow).Value = "Afgemeld"
+                        If GameGrid(ggColumnCancelled, gridRow).Value = "1" Then GameGrid(ggColumnTraject, gridRow).Value = "Afgemeld"
                     Next
                     gridRow += 1
 
@@ -388,36 +379,36 @@ Partial Public Class frmMain
         End If
     End Sub
     Public Sub ResetGameGridView(Optional cShow As Boolean = False)
-        GameGrid.Columns(0).Visible = cShow
-        GameGrid.Columns(2).Visible = Not cShow
-        GameGrid.Columns(7).Visible = Not cShow
-        GameGrid.Columns(8).Visible = Not cShow
-        GameGrid.Columns(9).Visible = Not cShow
-        GameGrid.Columns(11).Visible = cShow
-        GameGrid.Columns(12).Visible = cShow
+        GameGrid.Columns(ggColumnRanking).Visible = cShow
+        GameGrid.Columns(ggColumnLicenseID).Visible = Not cShow
+        GameGrid.Columns(ggColumnTraject).Visible = Not cShow
+        GameGrid.Columns(ggColumnClass).Visible = Not cShow
+        GameGrid.Columns(ggColumnGroup).Visible = Not cShow
+        GameGrid.Columns(ggColumnTime).Visible = cShow
+        GameGrid.Columns(ggColumnPF).Visible = cShow
         GameGrid.Columns(ggColumnF).Visible = cShow
         ' Column W also needs ShowRefused to be switched on.
         GameGrid.Columns(ggColumnW).Visible = cShow And ConfigData.ShowRefused
         GameGrid.Columns(ggColumnVak).Visible = cShow
-        GameGrid.Columns(18).Visible = cShow
+        GameGrid.Columns(ggColumnML).Visible = cShow
         GameGrid.Columns(ggColumnDisk).Visible = cShow
-        GameGrid.Columns(19).Visible = cShow
-        GameGrid.Columns(22).Visible = cShow
+        GameGrid.Columns(ggColumnPoints).Visible = cShow
+        GameGrid.Columns(ggColumnTitles).Visible = cShow
 
         ' Runs after the cShow settings and overrides column 0 and the cancelled column for the
         ' current PrintType.
-        If PrintType = 0 Then
-            GameGrid.Columns(0).Visible = False
+        If PrintType = ptApplication Then
+            GameGrid.Columns(ggColumnRanking).Visible = False
             GameGrid.Columns(ggColumnCancelled).Visible = True
-            GameGrid.Columns(16).Visible = False
+            GameGrid.Columns(ggColumnTimeFault).Visible = False
         Else
-            GameGrid.Columns(0).Visible = True
+            GameGrid.Columns(ggColumnRanking).Visible = True
             GameGrid.Columns(ggColumnCancelled).Visible = False
             ' Column 16 is shown only on result prints, not on the start list.
-            If PrintType = 1 Then
-                GameGrid.Columns(16).Visible = False
+            If PrintType = ptStartlist Then
+                GameGrid.Columns(ggColumnTimeFault).Visible = False
             Else
-                GameGrid.Columns(16).Visible = True
+                GameGrid.Columns(ggColumnTimeFault).Visible = True
             End If
         End If
         ' PrintPage scales these auto-sized widths, so printed column widths follow the grid
@@ -425,16 +416,16 @@ Partial Public Class frmMain
         GameGrid.AutoResizeColumns()
     End Sub
     Public Sub HideGameGridPoints(cShow As Boolean)
-        GameGrid.Columns(11).Visible = cShow
-        GameGrid.Columns(12).Visible = cShow
+        GameGrid.Columns(ggColumnTime).Visible = cShow
+        GameGrid.Columns(ggColumnPF).Visible = cShow
         GameGrid.Columns(ggColumnF).Visible = cShow
         GameGrid.Columns(ggColumnW).Visible = cShow And ConfigData.ShowRefused
         GameGrid.Columns(ggColumnCancelled).Visible = cShow
         GameGrid.Columns(ggColumnVak).Visible = cShow
         GameGrid.Columns(ggColumnDisk).Visible = cShow
-        GameGrid.Columns(18).Visible = cShow
-        GameGrid.Columns(19).Visible = cShow
-        GameGrid.Columns(22).Visible = cShow
+        GameGrid.Columns(ggColumnML).Visible = cShow
+        GameGrid.Columns(ggColumnPoints).Visible = cShow
+        GameGrid.Columns(ggColumnTitles).Visible = cShow
     End Sub
 
     Private Sub PrintStartLijstToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintStartLijstToolStripMenuItem.Click
@@ -446,7 +437,7 @@ Partial Public Class frmMain
             If AppStatus < 10 Then AppStatus = 2
             LoadPlayerlist()
 
-            PrintType = 1
+            PrintType = ptStartlist
             ResetGameGridView(False)
             SortOnStartnumber(True)
             PrintDocument1.DefaultPageSettings.Landscape = True
@@ -454,7 +445,7 @@ Partial Public Class frmMain
             If AppStatus < 10 Then AppStatus = 0
             ClearFields()
             FillCombos()
-            PrintType = 0
+            PrintType = ptApplication
             ResetGameGridView(True)
             TimerAutoHide.Enabled = True
         End If
@@ -499,7 +490,7 @@ Partial Public Class frmMain
         ' Only a status of 0 is raised to 2 here, unlike the about dialog, which raises any value
         ' below 10.
         If AppStatus = 0 Then AppStatus = 2
-        WriteLogging(7, "Settings; Showing settings - License", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, False)
+        WriteLogging(cSyslogDebug, "Settings; Showing settings - License", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, False)
         ClearFields()
 
         frmSettings.TabControl1.SelectTab(3)
@@ -517,7 +508,7 @@ Partial Public Class frmMain
                 EnableInputObjects(False)
                 ClearFields()
             End If
-            WriteLogging(5, "App.Settings; Setting maximum values of NumUpDown objects", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, False)
+            WriteLogging(cSyslogNotice, "App.Settings; Setting maximum values of NumUpDown objects", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, False)
             SetNumUpDownValues()
             HideGameGridPoints(True)
         End If
@@ -528,7 +519,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub InstellingenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InstellingenToolStripMenuItem.Click
         If AppStatus = 0 Then AppStatus = 2
-        WriteLogging(7, "Settings; Showing settings - Settings", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, False)
+        WriteLogging(cSyslogDebug, "Settings; Showing settings - Settings", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, False)
         frmSettings.TabControl1.SelectTab(0)
         If frmSettings.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             AppSettingsOverride(False, False)
@@ -542,7 +533,7 @@ Partial Public Class frmMain
                 EnableInputObjects(False)
                 ClearFields()
             End If
-            WriteLogging(5, "App.Settings; Setting maximum values of NumUpDown objects", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, False)
+            WriteLogging(cSyslogNotice, "App.Settings; Setting maximum values of NumUpDown objects", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, False)
             SetNumUpDownValues()
             HideGameGridPoints(True)
         End If
@@ -559,11 +550,11 @@ Partial Public Class frmMain
             ' Reset because the list is rebuilt from scratch.
             PreviousPlayerIndex = -1
             For icnt = 0 To GameGrid.RowCount - 1
-                player = GameGrid(1, icnt).Value & " - " & GameGrid(3, icnt).Value & " - " & GameGrid(4, icnt).Value
+                player = GameGrid(ggColumnStartNumber, icnt).Value & " - " & GameGrid(ggColumnHandler, icnt).Value & " - " & GameGrid(ggColumnDog, icnt).Value
                 ' Line feeds in the cells would otherwise break the combo entry.
                 player = Replace(player, vbLf, "")
                 ' Rows with an empty column 1 get no entry.
-                If player <> Nothing And GameGrid(1, icnt).Value <> "" Then
+                If player <> Nothing And GameGrid(ggColumnStartNumber, icnt).Value <> "" Then
                     comboPlayer.Items.Add(player)
                 End If
             Next

@@ -22,7 +22,7 @@ Partial Public Class frmMain
         Dim iFirst As Integer = FindMainRow(0)
         GameGrid.Rows.Clear()
         For iRow As Integer = 0 To dataGridMain.RowCount - 1
-            If iFirst >= 0 AndAlso dataGridMain(7, iRow).Value = dataGridMain(7, iFirst).Value And dataGridMain(8, iRow).Value = dataGridMain(8, iFirst).Value And dataGridMain(10, iRow).Value = dataGridMain(10, iFirst).Value Then
+            If iFirst >= 0 AndAlso dataGridMain(ggColumnTraject, iRow).Value = dataGridMain(ggColumnTraject, iFirst).Value And dataGridMain(ggColumnClass, iRow).Value = dataGridMain(ggColumnClass, iFirst).Value And dataGridMain(ggColumnParcours, iRow).Value = dataGridMain(ggColumnParcours, iFirst).Value Then
                 AddGameGridRow(iRow)
             End If
         Next
@@ -51,7 +51,7 @@ Partial Public Class frmMain
         If ConfigData.SelectPrinterDialog Then PrintDialog1.ShowDialog()
         PrintPreviewDialog1.ShowDialog()
         If AppStatus < 10 Then AppStatus = 0
-        PrintType = 0
+        PrintType = ptApplication
         ResetGameGridView(True)
         ReloadShownParcours()
         TimerAutoHide.Enabled = True

@@ -46,7 +46,6 @@ Partial Public Class frmMain
         ' A double click on a column header has no row to edit.
         If e.RowIndex < 0 Then Exit Sub
         'Show all fields double clicked
-        Dim MyHeaderCell As DataGridViewHeaderCell = frmEdit.GridPlayer.TopLeftHeaderCell
         For iCnt As Integer = 0 To dataGridPlayers.ColumnCount - 1
             If dataGridPlayers.Columns(iCnt).Visible = True Then
                 frmEdit.GridPlayer.Rows.Add(dataGridPlayers(iCnt, e.RowIndex).Value)
@@ -59,7 +58,7 @@ Partial Public Class frmMain
         frmEdit.GridPlayer.Rows(0).ReadOnly = True
 
         ' EditType is set before ShowDialog so it is in place while the dialog runs.
-        EditType = 0
+        EditType = editPlayer
         If frmEdit.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim rowsCount As Integer = 0
             Dim checkPlayer As String
@@ -76,7 +75,7 @@ Partial Public Class frmMain
             ' the edited values. PlayerIndex is reset after each copy, so duplicate entries are
             ' all updated.
             For lCnt As Integer = 0 To dataGridMain.RowCount - 1
-                checkPlayer = dataGridMain(1, lCnt).Value.ToString
+                checkPlayer = dataGridMain(ggColumnStartNumber, lCnt).Value.ToString
                 checkPlayer = Replace(checkPlayer, vbLf, "")
                 If checkPlayer = frmEdit.GridPlayer(0, 0).Value.ToString Then
                     PlayerIndex = lCnt
@@ -108,7 +107,6 @@ Partial Public Class frmMain
         ' A double click on a column header has no row to edit.
         If e.RowIndex < 0 Then Exit Sub
         'Show all fields double clicked
-        Dim MyHeaderCell As DataGridViewHeaderCell = frmEdit.GridPlayer.TopLeftHeaderCell
         For iCnt As Integer = 0 To dataGridMain.ColumnCount - 1
             If dataGridMain.Columns(iCnt).Visible = True Then
                 frmEdit.GridPlayer.Rows.Add(dataGridMain(iCnt, e.RowIndex).Value)
@@ -120,7 +118,7 @@ Partial Public Class frmMain
         frmEdit.GridPlayer.Rows(1).ReadOnly = True
         frmEdit.GridPlayer.Rows(2).ReadOnly = True
 
-        EditType = 1
+        EditType = editResults
         If frmEdit.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim rowsCount As Integer = 0
 
@@ -187,7 +185,7 @@ Partial Public Class frmMain
         End If
 
         ' PrintType 2 selects the course heading with judge, length, SPT and MPT in PrintPage.
-        PrintType = 2
+        PrintType = ptResults
 
         ' NumberOfGames, set next, is the number of courses PrintPage walks through, one per
         ' settings row.
@@ -207,7 +205,7 @@ Partial Public Class frmMain
 
         If AppStatus < 10 Then AppStatus = 0
 
-        PrintType = 0
+        PrintType = ptApplication
         ResetGameGridView(True)
         ClearFields()
         EnableInputObjects(False)
@@ -239,7 +237,6 @@ Partial Public Class frmMain
         Dim selPlayer As Integer = 0
         Dim strHeading As String
         Dim newParc As String = ""
-        Dim currentRowIndex As Integer
         Dim ParcoursCompleted As Integer = 0
 
         ' Settings columns are 0 name, 1 length, 2 SPT, 3 MPT and 4 judge. With an empty settings
@@ -272,10 +269,10 @@ Partial Public Class frmMain
         For row As Integer = 0 To dataGridMain.RowCount - 1
             If split(1).Length = 1 Then
                 ' A single character parcours name (V, C, G)
-                strHeading = dataGridMain(7, row).Value & " " & dataGridMain(8, row).Value & " " & dataGridMain(10, row).Value
+                strHeading = dataGridMain(ggColumnTraject, row).Value & " " & dataGridMain(ggColumnClass, row).Value & " " & dataGridMain(ggColumnParcours, row).Value
             Else
                 ' A two character parcours name (Vs, Vc, Gs, Gc)
-                strHeading = (dataGridMain(7, row).Value & " " & dataGridMain(8, row).Value & dataGridMain(9, row).Value & " " & dataGridMain(10, row).Value)
+                strHeading = (dataGridMain(ggColumnTraject, row).Value & " " & dataGridMain(ggColumnClass, row).Value & dataGridMain(ggColumnGroup, row).Value & " " & dataGridMain(ggColumnParcours, row).Value)
             End If
             ' The heading must equal the settings name exactly. With columns 7, 8 and 10 set to
             ' "A", "V" and "Vast Parcours", the heading is "A V Vast Parcours". That is the form
@@ -341,10 +338,10 @@ Partial Public Class frmMain
 
             ptlogo.Y = e.MarginBounds.Top + 20
             Select Case PrintType
-                Case 1
+                Case ptStartlist
                     e.Graphics.DrawString("Startlijst",
                         labSPT.Font, Brushes.Black, ptlogo)
-                Case 2
+                Case ptResults
                     If frmSettings.gridGameSettings.Item(4, MultiPagesCount).Value <> "" Then
                         e.Graphics.DrawString(frmSettings.gridGameSettings.Item(0, MultiPagesCount).Value & "  |  Keurmeester: " & frmSettings.gridGameSettings.Item(4, MultiPagesCount).Value,
                             labSPT.Font, Brushes.Black, ptlogo)
@@ -383,10 +380,9 @@ Partial Public Class frmMain
             ' Column widths come from the row at mRow, so it must be a valid index. With 5 rows,
             ' an mRow of 7 goes back to 0, and an mRow of 5 is lowered to 4 with a log entry.
             If GameGrid.RowCount > 0 Then
-                currentRowIndex = GameGrid.RowCount
-                If mRow > currentRowIndex Then mRow = 0
+                If mRow > GameGrid.RowCount Then mRow = 0
                 If mRow > GameGrid.RowCount - 1 Then
-                    WriteLogging(3, "Error; mRow value to high (" & mRow & "), lowering to max (" & GameGrid.RowCount - 1 & ")", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, False)
+                    WriteLogging(cSyslogError, "Error; mRow value to high (" & mRow & "), lowering to max (" & GameGrid.RowCount - 1 & ")", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, False)
                     mRow = GameGrid.RowCount - 1
                 End If
 
@@ -400,7 +396,7 @@ Partial Public Class frmMain
                         ' Columns 3, 4 and 11 get 20 extra pixels. Widths scale with PrintZoom as
                         ' a percentage: a 100 pixel column at zoom 80 prints 80 wide, or 100 for
                         ' these three.
-                        If currentCell.ColumnIndex = 3 Or currentCell.ColumnIndex = 4 Or currentCell.ColumnIndex = 11 Then
+                        If currentCell.ColumnIndex = ggColumnHandler Or currentCell.ColumnIndex = ggColumnDog Or currentCell.ColumnIndex = ggColumnTime Then
                             cellBounds = New Rectangle(X, Y, (currentCell.Size.Width * (ConfigData.PrintZoom / 100)) + 20, currentCell.Size.Height)
                         Else
                             cellBounds = New Rectangle(X, Y, currentCell.Size.Width * (ConfigData.PrintZoom / 100), currentCell.Size.Height)
@@ -455,12 +451,11 @@ Partial Public Class frmMain
                     ' Reset the row height
                     rowHeight = 0
 
-                    X = e.MarginBounds.Left
                     For Each currentCell In currentRow.Cells
                         If currentCell.Visible = False Then
                             ' Skip hidden columns
                         Else
-                            If currentCell.ColumnIndex = 3 Or currentCell.ColumnIndex = 4 Or currentCell.ColumnIndex = 11 Then
+                            If currentCell.ColumnIndex = ggColumnHandler Or currentCell.ColumnIndex = ggColumnDog Or currentCell.ColumnIndex = ggColumnTime Then
                                 cellBounds = New Rectangle(X, Y, (currentCell.Size.Width * (ConfigData.PrintZoom / 100)) + 20, currentCell.Size.Height)
                             Else
                                 cellBounds = New Rectangle(X, Y, currentCell.Size.Width * (ConfigData.PrintZoom / 100), currentCell.Size.Height)
@@ -483,7 +478,7 @@ Partial Public Class frmMain
                             End Select
 
                             ' Draw the string into the cell.
-                            If PrintType <> 1 And GameGrid.Item(19, rowIndex).Value = "0" Then
+                            If PrintType <> ptStartlist And GameGrid.Item(ggColumnPoints, rowIndex).Value = "0" Then
                                 ' Entries with 0 in column 19 print gray, except on the start list
                                 ' (PrintType 1).
                                 e.Graphics.DrawString(currentCell.FormattedValue.ToString(), GameGrid.Font, Brushes.DarkGray, cellBounds, sf)
@@ -560,7 +555,7 @@ Partial Public Class frmMain
         If OpenImportFile.ShowDialog() = DialogResult.OK Then
             ' The start-list type is set before the view is reset, so the loaded file appears in
             ' start-list form.
-            PrintType = 1
+            PrintType = ptStartlist
             ResetGameGridView(False)
             ClearFields()
             EnableInputObjects(False)
@@ -588,17 +583,17 @@ Partial Public Class frmMain
             For iCnt As Integer = 0 To dataGridPlayers.RowCount - 1
                 ' Rows with an empty column 1 are skipped, and a non-empty value must convert with
                 ' CInt.
-                If dataGridPlayers.Item(1, iCnt).Value = Nothing <> True Then
-                    If CInt(dataGridPlayers.Item(1, iCnt).Value) > iMaxGame Then
-                        iMaxGame = dataGridPlayers.Item(1, iCnt).Value
+                If dataGridPlayers.Item(ggColumnStartNumber, iCnt).Value <> Nothing Then
+                    If CInt(dataGridPlayers.Item(ggColumnStartNumber, iCnt).Value) > iMaxGame Then
+                        iMaxGame = dataGridPlayers.Item(ggColumnStartNumber, iCnt).Value
                     End If
 
                     ' The group is column 7 plus column 8; for classes other than V and C, column
                     ' 9 is appended without a space, so G with s gives Gs.
-                    If dataGridPlayers(8, iCnt).Value = "V" Or dataGridPlayers(8, iCnt).Value = "C" Then
-                        tempGrp = dataGridPlayers(7, iCnt).Value & " " & dataGridPlayers(8, iCnt).Value
+                    If dataGridPlayers(ggColumnClass, iCnt).Value = "V" Or dataGridPlayers(ggColumnClass, iCnt).Value = "C" Then
+                        tempGrp = dataGridPlayers(ggColumnTraject, iCnt).Value & " " & dataGridPlayers(ggColumnClass, iCnt).Value
                     Else
-                        tempGrp = dataGridPlayers(7, iCnt).Value & " " & dataGridPlayers(8, iCnt).Value & dataGridPlayers(9, iCnt).Value
+                        tempGrp = dataGridPlayers(ggColumnTraject, iCnt).Value & " " & dataGridPlayers(ggColumnClass, iCnt).Value & dataGridPlayers(ggColumnGroup, iCnt).Value
                     End If
 
                     ' Fill the gridGameSettings grid
@@ -634,7 +629,7 @@ Partial Public Class frmMain
     ''' first through its menu item, then the veterans' day result sorted on championship ranking.
     ''' </summary>
     Private Sub PrintVeteranenDaguitslagToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintVeteranenDaguitslagToolStripMenuItem.Click
-        If GameGrid.Item(8, 0).Value = "V" Then
+        If GameGrid.Item(ggColumnClass, 0).Value = "V" Then
             PrintParcoursUitslagToolStripMenuItem.PerformClick()
 
             If GameGrid.RowCount > 0 Then
@@ -647,7 +642,7 @@ Partial Public Class frmMain
                 ' Calculate points for the current parcours
                 RecalcCurrentGame()
 
-                PrintType = 6
+                PrintType = ptResultsVeterans
 
                 ' Sort on championship ranking
                 SortOnChampionship(False, False, True, False)
@@ -667,7 +662,7 @@ Partial Public Class frmMain
 
                 If AppStatus < 10 Then AppStatus = 0
 
-                PrintType = 0
+                PrintType = ptApplication
                 ResetGameGridView(True)
                 RecalcAllGame(True)
                 EnableInputObjects(False)

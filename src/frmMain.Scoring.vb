@@ -11,10 +11,10 @@ Partial Public Class frmMain
     ''' the others ("A Gs Vast Parcours").
     ''' </summary>
     Public Function ParcoursName(grid As DataGridView, iRow As Integer) As String
-        If grid(8, iRow).Value = "V" Or grid(8, iRow).Value = "C" Then
-            Return grid(7, iRow).Value & " " & grid(8, iRow).Value & " " & grid(10, iRow).Value
+        If grid(ggColumnClass, iRow).Value = "V" Or grid(ggColumnClass, iRow).Value = "C" Then
+            Return grid(ggColumnTraject, iRow).Value & " " & grid(ggColumnClass, iRow).Value & " " & grid(ggColumnParcours, iRow).Value
         End If
-        Return grid(7, iRow).Value & " " & grid(8, iRow).Value & grid(9, iRow).Value & " " & grid(10, iRow).Value
+        Return grid(ggColumnTraject, iRow).Value & " " & grid(ggColumnClass, iRow).Value & grid(ggColumnGroup, iRow).Value & " " & grid(ggColumnParcours, iRow).Value
     End Function
 
     ''' <summary>
@@ -22,7 +22,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Function FindMainRow(iGameRow As Integer) As Integer
         For iRow As Integer = 0 To dataGridMain.RowCount - 1
-            If dataGridMain(1, iRow).Value = GameGrid(1, iGameRow).Value And ParcoursName(dataGridMain, iRow) = ParcoursName(GameGrid, iGameRow) Then Return iRow
+            If dataGridMain(ggColumnStartNumber, iRow).Value = GameGrid(ggColumnStartNumber, iGameRow).Value And ParcoursName(dataGridMain, iRow) = ParcoursName(GameGrid, iGameRow) Then Return iRow
         Next
         Return -1
     End Function
@@ -131,7 +131,7 @@ Partial Public Class frmMain
         chkCancelled.Checked = GameGrid(ggColumnCancelled, r).Value = "1"
         CalcPoints(False)
         butBack.Enabled = txtTime.Enabled And PlayerIndex > 0
-        GameGrid.CurrentCell = GameGrid(1, r)
+        GameGrid.CurrentCell = GameGrid(ggColumnStartNumber, r)
         ColorCodingGrid(r)
         txtTime.Focus()
     End Sub
@@ -329,7 +329,7 @@ Partial Public Class frmMain
         Dim sOpen As String = ""
         For r As Integer = 0 To GameGrid.RowCount - 1
             If GameGrid(ggColumnCancelled, r).Value <> "1" And Trim(GameGrid(ggColumnTime, r).Value & "") = "" And GameGrid(ggColumnDisk, r).Value <> "1" Then
-                sOpen &= GameGrid(1, r).Value & " - " & GameGrid(3, r).Value & " - " & GameGrid(4, r).Value & vbNewLine
+                sOpen &= GameGrid(ggColumnStartNumber, r).Value & " - " & GameGrid(ggColumnHandler, r).Value & " - " & GameGrid(ggColumnDog, r).Value & vbNewLine
             End If
         Next
         If sOpen <> "" Then MsgBox("Nog niet ingevoerd:" & vbNewLine & sOpen, MsgBoxStyle.Information, labParcoursProgress.Text)
@@ -361,7 +361,7 @@ Partial Public Class frmMain
             Dim a As String = CType(x, DataGridViewRow).Cells(iColumn).Value & ""
             Dim b As String = CType(y, DataGridViewRow).Cells(iColumn).Value & ""
             Dim c As Integer = If(IsNumeric(a), Val(a), Double.MaxValue).CompareTo(If(IsNumeric(b), Val(b), Double.MaxValue))
-            If c = 0 Then c = Val(CType(x, DataGridViewRow).Cells(1).Value & "").CompareTo(Val(CType(y, DataGridViewRow).Cells(1).Value & ""))
+            If c = 0 Then c = Val(CType(x, DataGridViewRow).Cells(ggColumnStartNumber).Value & "").CompareTo(Val(CType(y, DataGridViewRow).Cells(ggColumnStartNumber).Value & ""))
             Return c
         End Function
     End Class
@@ -391,7 +391,7 @@ Partial Public Class frmMain
         For r As Integer = 0 To GameGrid.RowCount - 1
             Dim iTotal As Integer = 0
             For iRow As Integer = 0 To dataGridMain.RowCount - 1
-                If dataGridMain(1, iRow).Value = GameGrid(1, r).Value Then iTotal += Val(dataGridMain(ggColumnPoints, iRow).Value & "")
+                If dataGridMain(ggColumnStartNumber, iRow).Value = GameGrid(ggColumnStartNumber, r).Value Then iTotal += Val(dataGridMain(ggColumnPoints, iRow).Value & "")
             Next
             totals(r) = iTotal
             GameGrid(ggColumnRanking, r).Value = ""

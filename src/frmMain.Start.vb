@@ -4,7 +4,7 @@ Partial Public Class frmMain
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles Me.Load
         ConfigData = ConfigType.ReadConfig()
         If Not IO.File.Exists(ConfigType.ConfigFileName()) Then ConfigData.WriteConfig()
-        WriteLogging(6, "App; Start " & My.Application.Info.Description & " v" & My.Application.Info.Version.ToString, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
+        WriteLogging(cSyslogInformational, "App; Start " & My.Application.Info.Description & " v" & My.Application.Info.Version.ToString, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
         AppSettingsOverride(False, False)
         SetNumUpDownValues()
         labTextSize.Text = "Tekst grootte " & CInt(GameGrid.Font.Size)
@@ -71,7 +71,7 @@ Partial Public Class frmMain
         If IO.File.Exists(sFile) Then
             Process.Start(sFile)
         Else
-            WriteLogging(3, sName & " niet gevonden", "JalmeRix.Log", MessageBoxIcon.Exclamation)
+            WriteLogging(cSyslogError, sName & " niet gevonden", "JalmeRix.Log", MessageBoxIcon.Exclamation)
         End If
     End Sub
 
@@ -90,7 +90,7 @@ Partial Public Class frmMain
         TimerAutoHide.Enabled = ConfigData.AutoHidePoints
         If Not ConfigData.AutoHidePoints Then HideGameGridPoints(True)
         If iLog Then
-            WriteLogging(7, "App.Settings; PrintZoom " & ConfigData.PrintZoom & ", SelectPrinterDialog " & ConfigData.SelectPrinterDialog & ", ShowRefused " & ConfigData.ShowRefused & ", AutoHidePoints " & ConfigData.AutoHidePoints, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
+            WriteLogging(cSyslogDebug, "App.Settings; PrintZoom " & ConfigData.PrintZoom & ", SelectPrinterDialog " & ConfigData.SelectPrinterDialog & ", ShowRefused " & ConfigData.ShowRefused & ", AutoHidePoints " & ConfigData.AutoHidePoints, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
         End If
     End Sub
 
@@ -141,7 +141,7 @@ Partial Public Class frmMain
             labGameListStatus.Text = sWarning
             labGameListStatus.ForeColor = cHighlightError
             labGameListStatus.Visible = True
-            WriteLogging(4, "Game; " & WarningLabel.Text, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
+            WriteLogging(cSyslogWarning, "Game; " & WarningLabel.Text, "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
         ElseIf iClear Or iCheck Then
             WarningLabel.Text = ""
             labGameListStatus.Visible = False

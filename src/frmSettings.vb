@@ -24,7 +24,7 @@ Public Class frmSettings
                 txtLicensePassphrase.Text = New Simple3Des(My.Computer.Name).DecryptData(cfg.appLicensePSK)
                 sShownPassphrase = txtLicensePassphrase.Text
             Catch ex As System.Security.Cryptography.CryptographicException
-                WriteLogging(3, "Settings; Stored license password could not be read", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
+                WriteLogging(frmMain.cSyslogError, "Settings; Stored license password could not be read", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
             End Try
         End If
     End Sub
@@ -55,7 +55,7 @@ Public Class frmSettings
             cfg.appLicensePSK = If(txtLicensePassphrase.Text = "", "", New Simple3Des(My.Computer.Name).EncryptData(txtLicensePassphrase.Text))
         End If
         cfg.WriteConfig()
-        WriteLogging(6, "Settings; Settings saved", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
+        WriteLogging(frmMain.cSyslogInformational, "Settings; Settings saved", "JalmeRix.Log", MessageBoxIcon.None, MessageBoxButtons.OK, True)
 
         frmMain.WriteInventoryDBFile(False, "")
         If blnLicenseChanged Then

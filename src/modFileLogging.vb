@@ -13,7 +13,7 @@ Module modFileLogging
     ''' <summary>
     ''' Shows the message and writes the logging to AppData
     ''' </summary>
-    ''' <param name="iLogLevel">0 = fout, 1 = informatie, 2 = warning, 3 = debugging</param>
+    ''' <param name="iLogLevel">syslog-niveau: frmMain.cSyslogEmergency (0) t/m cSyslogDebug (7)</param>
     ''' <param name="iLogText">Tekst die gelogt moet worden</param>
     ''' <param name="iMsgBoxHeader">Custom header</param>
     ''' <param name="iMsgBoxIcon">Icon van de Kader</param>
@@ -30,7 +30,7 @@ Module modFileLogging
         If Not frmMain.ConfigData.loglevel < iLogLevel Then
             ' Lower numbers are more severe. With loglevel 2, levels 0 to 2 are written and level
             ' 3 is not.
-            WriteLogFile(CStr(iLogLevel) & "; " & iLogText, iLogLevel)
+            WriteLogFile(iLogLevel & "; " & iLogText, iLogLevel)
         End If
 
     End Sub
@@ -49,7 +49,7 @@ Module modFileLogging
         Try
             ' One file per day, e.g. logging_20240131.log, appended to. Any write failure is
             ' swallowed, so a lost entry never reaches the caller.
-            My.Computer.FileSystem.WriteAllText(GetAppDataPath() & "\log\logging_" & Now.ToString("yyyyMMdd") & ".log", CStr(Now) & ": " & iLogging & vbCrLf, True)
+            My.Computer.FileSystem.WriteAllText(GetAppDataPath() & "\log\logging_" & Now.ToString("yyyyMMdd") & ".log", Now & ": " & iLogging & vbCrLf, True)
         Catch ex As Exception
             ' Do nothing
         End Try
