@@ -88,11 +88,11 @@ Partial Public Class frmMain
             ' APITimer gave up on this request already.
         ElseIf e.Error IsNot Nothing Then
             SetAPIOnline(False, e.Error.Message)
-            APIJobDone(APITask, "ERROR API offline: " & e.Error.Message)
+            APITaskDone(APITask, "ERROR API offline: " & e.Error.Message)
         Else
             SetAPIOnline(True, "")
             APIWorkerResult = CStr(e.Result)
-            APIJobDone(APITask, APIWorkerResult)
+            APITaskDone(APITask, APIWorkerResult)
         End If
         APINextRequest()
     End Sub
@@ -108,7 +108,7 @@ Partial Public Class frmMain
             APIWorker.CancelAsync()
             APIQueue.Clear()
             SetAPIOnline(False, "geen antwoord binnen " & APITimeout & " seconden")
-            APIJobDone(APITask, "ERROR API offline: geen antwoord binnen " & APITimeout & " seconden")
+            APITaskDone(APITask, "ERROR API offline: geen antwoord binnen " & APITimeout & " seconden")
         End If
     End Sub
 
@@ -123,9 +123,9 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Hands the answer of a request to its job.
+    ''' Acts on the answer of a request, by its task number.
     ''' </summary>
-    Private Sub APIJobDone(iTask As Integer, sResult As String)
+    Private Sub APITaskDone(iTask As Integer, sResult As String)
         Dim blnError As Boolean = sResult.StartsWith("ERROR ")
         Select Case iTask
             Case cAPIGETAppLicense

@@ -30,9 +30,9 @@ Partial Public Class frmMain
 
         Dim currentRow As DataGridViewRow
 
-        Dim MaxPointsClass As Integer = 0
+        Dim ParcoursCompleted As Integer = 0
         Dim LogoImage As Image = My.Resources.appicon
-        Dim p3 As Point
+        Dim drawPoint As Point
         Dim t As String
 
         If newpage Then
@@ -44,53 +44,53 @@ Partial Public Class frmMain
                     LogoImage = Image.FromFile(IO.Path.Combine(Application.StartupPath, "data", "gamelogo.png"))
                 End If
             End If
-            p3 = New Point(e.MarginBounds.Right - LogoImage.Width, e.MarginBounds.Top - 50)
-            e.Graphics.DrawImage(LogoImage, p3)
+            drawPoint = New Point(e.MarginBounds.Right - LogoImage.Width, e.MarginBounds.Top - 50)
+            e.Graphics.DrawImage(LogoImage, drawPoint)
             LogoImage.Dispose()
             t = ""
             If frmSettings.chkCompetitionGame.Checked = False Then t = "  |  Fun wedstrijd"
-            p3 = New Point(e.MarginBounds.Left, e.MarginBounds.Top - 10)
-            e.Graphics.DrawString(frmSettings.txtOrganizer.Text & "  |  " & frmSettings.txtGameLocation.Text & "  |  " & frmSettings.txtGameDate.Text & t, labSPT.Font, Brushes.DarkBlue, p3)
+            drawPoint = New Point(e.MarginBounds.Left, e.MarginBounds.Top - 10)
+            e.Graphics.DrawString(frmSettings.txtOrganizer.Text & "  |  " & frmSettings.txtGameLocation.Text & "  |  " & frmSettings.txtGameDate.Text & t, labSPT.Font, Brushes.DarkBlue, drawPoint)
 
-            p3.Y = e.MarginBounds.Top + 20
+            drawPoint.Y = e.MarginBounds.Top + 20
             Select Case PrintType
                 Case ptStartlist
-                    e.Graphics.DrawString("Startlijst", labSPT.Font, Brushes.Black, p3)
+                    e.Graphics.DrawString("Startlijst", labSPT.Font, Brushes.Black, drawPoint)
                 Case ptResults 'Output Parcours results
                     If txtKeurmeester.Text <> "" Then
-                        e.Graphics.DrawString(comboGame.Text & "  |  Keurmeester: " & txtKeurmeester.Text, labSPT.Font, Brushes.Black, p3)
+                        e.Graphics.DrawString(comboGame.Text & "  |  Keurmeester: " & txtKeurmeester.Text, labSPT.Font, Brushes.Black, drawPoint)
                     Else
-                        e.Graphics.DrawString(comboGame.Text, labSPT.Font, Brushes.Black, p3)
+                        e.Graphics.DrawString(comboGame.Text, labSPT.Font, Brushes.Black, drawPoint)
                     End If
 
-                    MaxPointsClass = ParcoursCompleted2(comboGame.Text, "")
+                    ParcoursCompleted = ParcoursCompleted2(comboGame.Text, "")
                     ' A parcours that is not fully entered shows its percentage, e.g. 75 gives
                     ' "75% ingevoerd"; at 100 nothing is added.
-                    If MaxPointsClass < 100 Then t = MaxPointsClass & "% ingevoerd" Else t = ""
-                    p3.Y = e.MarginBounds.Top + 50
-                    e.Graphics.DrawString("Lengte: " & txtLength.Text & " meter  |  SPT: " & txtSPT.Text & " seconden  |  MPT: " & txtMPT.Text & " seconden" & t, labKeurmeester.Font, Brushes.DarkBlue, p3)
+                    If ParcoursCompleted < 100 Then t = ParcoursCompleted & "% ingevoerd" Else t = ""
+                    drawPoint.Y = e.MarginBounds.Top + 50
+                    e.Graphics.DrawString("Lengte: " & txtLength.Text & " meter  |  SPT: " & txtSPT.Text & " seconden  |  MPT: " & txtMPT.Text & " seconden" & t, labKeurmeester.Font, Brushes.DarkBlue, drawPoint)
 
                 Case ptResultsChampionshipStartlist
                     ' These titles read columns 7 to 9 of the first grid row, so the grid needs at
                     ' least one row.
-                    e.Graphics.DrawString(GameGrid(ggColumnTraject, 0).Value & " " & GameGrid(ggColumnClass, 0).Value & " " & GameGrid(ggColumnGroup, 0).Value & "  |  NK Finale wedstrijd startlijst / tussenstand", labSPT.Font, Brushes.Black, p3)
+                    e.Graphics.DrawString(GameGrid(ggColumnTraject, 0).Value & " " & GameGrid(ggColumnClass, 0).Value & " " & GameGrid(ggColumnGroup, 0).Value & "  |  NK Finale wedstrijd startlijst / tussenstand", labSPT.Font, Brushes.Black, drawPoint)
                 Case ptResultsChampionship
-                    e.Graphics.DrawString(GameGrid(ggColumnTraject, 0).Value & " " & GameGrid(ggColumnClass, 0).Value & " " & GameGrid(ggColumnGroup, 0).Value & "  |  NK Uitslag", labSPT.Font, Brushes.Black, p3)
+                    e.Graphics.DrawString(GameGrid(ggColumnTraject, 0).Value & " " & GameGrid(ggColumnClass, 0).Value & " " & GameGrid(ggColumnGroup, 0).Value & "  |  NK Uitslag", labSPT.Font, Brushes.Black, drawPoint)
                 Case ptResultsVeterans
                     Dim sTitle As String()
                     sTitle = comboGame.Text.Split(" ")
                     If txtKeurmeester.Text <> "" Then
                         ' comboGame.Text needs at least four space-separated words, the second
                         ' non-empty, or these indexes throw.
-                        e.Graphics.DrawString(sTitle(0) & " " & sTitle(1).Substring(0, 1) & " " & sTitle(2) & " " & sTitle(3) & "  |  Keurmeester: " & txtKeurmeester.Text, labSPT.Font, Brushes.Black, p3)
+                        e.Graphics.DrawString(sTitle(0) & " " & sTitle(1).Substring(0, 1) & " " & sTitle(2) & " " & sTitle(3) & "  |  Keurmeester: " & txtKeurmeester.Text, labSPT.Font, Brushes.Black, drawPoint)
                     Else
-                        e.Graphics.DrawString(sTitle(0) & " " & sTitle(1).Substring(0, 1) & " " & sTitle(2) & " " & sTitle(3), labSPT.Font, Brushes.Black, p3)
+                        e.Graphics.DrawString(sTitle(0) & " " & sTitle(1).Substring(0, 1) & " " & sTitle(2) & " " & sTitle(3), labSPT.Font, Brushes.Black, drawPoint)
                     End If
 
-                    MaxPointsClass = ParcoursCompleted2(comboGame.Text, "")
-                    If MaxPointsClass < 100 Then t = MaxPointsClass & "% ingevoerd" Else t = ""
-                    p3.Y = e.MarginBounds.Top + 50
-                    e.Graphics.DrawString("Lengte: " & txtLength.Text & " meter  |  SPT: " & txtSPT.Text & " seconden  |  MPT: " & txtMPT.Text & " seconden" & t, labKeurmeester.Font, Brushes.DarkBlue, p3)
+                    ParcoursCompleted = ParcoursCompleted2(comboGame.Text, "")
+                    If ParcoursCompleted < 100 Then t = ParcoursCompleted & "% ingevoerd" Else t = ""
+                    drawPoint.Y = e.MarginBounds.Top + 50
+                    e.Graphics.DrawString("Lengte: " & txtLength.Text & " meter  |  SPT: " & txtSPT.Text & " seconden  |  MPT: " & txtMPT.Text & " seconden" & t, labKeurmeester.Font, Brushes.DarkBlue, drawPoint)
             End Select
 
             'Print Footer
@@ -99,10 +99,10 @@ Partial Public Class frmMain
             Else
                 t = My.Application.Info.Description & "  v" & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Build
             End If
-            p3.X = e.MarginBounds.Left
+            drawPoint.X = e.MarginBounds.Left
             ' The footer is drawn 30 pixels below the bottom margin, inside the page margin.
-            p3.Y = e.MarginBounds.Bottom + 30
-            e.Graphics.DrawString(t & "  |   Copyright © 2025 - Synelor Hoopers Nederland", dataGridMain.Font, Brushes.Black, p3)
+            drawPoint.Y = e.MarginBounds.Bottom + 30
+            e.Graphics.DrawString(t & "  |   Copyright © 2025 - Synelor Hoopers Nederland", dataGridMain.Font, Brushes.Black, drawPoint)
 
             ' Clamps mRow to the last row index, e.g. 12 rows lowers a stale mRow of 15 to 11.
             If mRow > GameGrid.RowCount - 1 Then

@@ -324,29 +324,29 @@ Partial Public Class frmMain
                 logoimgSynelor = Image.FromFile(IO.Path.Combine(Application.StartupPath, "data", "applogo.png"))
             End If
 
-            Dim ptlogo As New Point(e.MarginBounds.Right - logoimgSynelor.Width, e.MarginBounds.Top - 50)
-            e.Graphics.DrawImage(logoimgSynelor, ptlogo)
+            Dim drawPoint As New Point(e.MarginBounds.Right - logoimgSynelor.Width, e.MarginBounds.Top - 50)
+            e.Graphics.DrawImage(logoimgSynelor, drawPoint)
             logoimgSynelor.Dispose()
 
-            ptlogo = New Point(e.MarginBounds.Left, e.MarginBounds.Top - 10)
+            drawPoint = New Point(e.MarginBounds.Left, e.MarginBounds.Top - 10)
             Dim strAddline As String = ""
             If frmSettings.chkCompetitionGame.Checked = False Then
                 strAddline = "  |  Fun wedstrijd"
             End If
             e.Graphics.DrawString(frmSettings.txtOrganizer.Text & "  |  " & frmSettings.txtGameLocation.Text & "  |  " & frmSettings.txtGameDate.Text & strAddline,
-                labSPT.Font, Brushes.DarkBlue, ptlogo)
+                labSPT.Font, Brushes.DarkBlue, drawPoint)
 
-            ptlogo.Y = e.MarginBounds.Top + 20
+            drawPoint.Y = e.MarginBounds.Top + 20
             Select Case PrintType
                 Case ptStartlist
                     e.Graphics.DrawString("Startlijst",
-                        labSPT.Font, Brushes.Black, ptlogo)
+                        labSPT.Font, Brushes.Black, drawPoint)
                 Case ptResults
                     If frmSettings.gridGameSettings.Item(4, MultiPagesCount).Value <> "" Then
                         e.Graphics.DrawString(frmSettings.gridGameSettings.Item(0, MultiPagesCount).Value & "  |  Keurmeester: " & frmSettings.gridGameSettings.Item(4, MultiPagesCount).Value,
-                            labSPT.Font, Brushes.Black, ptlogo)
+                            labSPT.Font, Brushes.Black, drawPoint)
                     Else
-                        e.Graphics.DrawString(frmSettings.gridGameSettings.Item(0, MultiPagesCount).Value, labSPT.Font, Brushes.Black, ptlogo)
+                        e.Graphics.DrawString(frmSettings.gridGameSettings.Item(0, MultiPagesCount).Value, labSPT.Font, Brushes.Black, drawPoint)
                     End If
 
                     ParcoursCompleted = ParcoursCompleted2(newParc, "")
@@ -357,9 +357,9 @@ Partial Public Class frmMain
                         strAddline = ""
                     End If
 
-                    ptlogo.Y = e.MarginBounds.Top + 50
+                    drawPoint.Y = e.MarginBounds.Top + 50
                     e.Graphics.DrawString("Lengte: " & frmSettings.gridGameSettings.Item(1, MultiPagesCount).Value & " meter  |  SPT: " & frmSettings.gridGameSettings.Item(2, MultiPagesCount).Value & " seconden  |  MPT: " & frmSettings.gridGameSettings.Item(3, MultiPagesCount).Value & " seconden" & strAddline,
-                        labKeurmeester.Font, Brushes.DarkBlue, ptlogo)
+                        labKeurmeester.Font, Brushes.DarkBlue, drawPoint)
             End Select
 
             ' Get app version
@@ -372,10 +372,10 @@ Partial Public Class frmMain
                 appVersion = My.Application.Info.Description & "  v" & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Build
             End If
 
-            ptlogo.X = e.MarginBounds.Left
-            ptlogo.Y = e.MarginBounds.Bottom + 30
+            drawPoint.X = e.MarginBounds.Left
+            drawPoint.Y = e.MarginBounds.Bottom + 30
             e.Graphics.DrawString(appVersion & "  |  Copyright © 2025 - Voorbeeld Vereniging",
-                        dataGridMain.Font, Brushes.Black, ptlogo)
+                        dataGridMain.Font, Brushes.Black, drawPoint)
 
             ' Column widths come from the row at mRow, so it must be a valid index. With 5 rows,
             ' an mRow of 7 goes back to 0, and an mRow of 5 is lowered to 4 with a log entry.
