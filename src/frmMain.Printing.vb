@@ -98,14 +98,14 @@ Partial Public Class frmMain
         ' The other columns share what is left of the width between the margins.
         Dim iWidth As Integer = (e.MarginBounds.Width - widths(ggColumnHandler) - widths(ggColumnDog)) \ (columns.Count - widths.Count)
 
-        Dim p3 As New Point(e.MarginBounds.Left, e.MarginBounds.Top - 10)
-        e.Graphics.DrawString(frmSettings.txtOrganizer.Text & "  |  " & frmSettings.txtGameLocation.Text & "  |  " & frmSettings.txtGameDate.Text, labSPT.Font, Brushes.DarkBlue, p3)
-        p3.Y = e.MarginBounds.Top + 20
-        e.Graphics.DrawString("Uitslagen blad  |  " & comboGame.Text & If(txtKeurmeester.Text <> "", "  |  Keurmeester: " & txtKeurmeester.Text, ""), labSPT.Font, Brushes.Black, p3)
-        p3.Y = e.MarginBounds.Top + 50
-        e.Graphics.DrawString("Lengte: " & txtLength.Text & " meter  |  SPT: " & txtSPT.Text & " seconden  |  MPT: " & txtMPT.Text & " seconden", labKeurmeester.Font, Brushes.DarkBlue, p3)
-        p3.Y = e.MarginBounds.Bottom + 30
-        e.Graphics.DrawString(My.Application.Info.Description & "  v" & My.Application.Info.Version.ToString(3) & "  |  " & cCopyrightString, dataGridMain.Font, Brushes.Black, p3)
+        Dim drawPoint As New Point(e.MarginBounds.Left, e.MarginBounds.Top - 10)
+        e.Graphics.DrawString(frmSettings.txtOrganizer.Text & "  |  " & frmSettings.txtGameLocation.Text & "  |  " & frmSettings.txtGameDate.Text, labSPT.Font, Brushes.DarkBlue, drawPoint)
+        drawPoint.Y = e.MarginBounds.Top + 20
+        e.Graphics.DrawString("Uitslagen blad  |  " & comboGame.Text & If(txtKeurmeester.Text <> "", "  |  Keurmeester: " & txtKeurmeester.Text, ""), labSPT.Font, Brushes.Black, drawPoint)
+        drawPoint.Y = e.MarginBounds.Top + 50
+        e.Graphics.DrawString("Lengte: " & txtLength.Text & " meter  |  SPT: " & txtSPT.Text & " seconden  |  MPT: " & txtMPT.Text & " seconden", labKeurmeester.Font, Brushes.DarkBlue, drawPoint)
+        drawPoint.Y = e.MarginBounds.Bottom + 30
+        e.Graphics.DrawString(My.Application.Info.Description & "  v" & My.Application.Info.Version.ToString(3) & "  |  " & cCopyrightString, dataGridMain.Font, Brushes.Black, drawPoint)
 
         Dim top As Integer = e.MarginBounds.Top + 80
         Dim rowHeight As Integer = CInt(GameGrid.Font.GetHeight(e.Graphics)) + 8
